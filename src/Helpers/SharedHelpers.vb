@@ -6,11 +6,34 @@ Module SharedHelpers
         None
         Build
         Rebuild
+        Compile
+        Analyze
+        Help
     End Enum
     Enum BuildTarget
         Debug
         Release
+        All
+        Primary
+        Secondary
     End Enum
+
+    ''' <summary>
+    ''' Opens the page the program names for the target: the about box's website and support links,
+    ''' the page the script list is read from, and the update download.
+    ''' </summary>
+    Public Sub OpenLink(ByVal target As BuildTarget)
+        Select Case target
+            Case BuildTarget.Primary
+                Process.Start(ResourceStrings.ReadEncodedString(825))
+            Case BuildTarget.Secondary
+                Process.Start(ResourceStrings.ReadEncodedString(971))
+            Case BuildTarget.All
+                Process.Start(ResourceStrings.ReadEncodedString(1194))
+            Case BuildTarget.Release
+                Process.Start(ResourceStrings.ReadEncodedString(15073))
+        End Select
+    End Sub
 
     Public Function JoinSplitParts(ByVal input As String) As String
         ' Regex.Split removes every match of the pattern, and joining with Nothing puts the

@@ -12,6 +12,8 @@ Partial Public Class frmMain
 
 #Region "Variables"
 
+    Private Delegate Sub LogLineDelegate(Message As String)
+
 #End Region
 
 #Region "Controls"
@@ -116,7 +118,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Writes an empty value under the key read at load, so the next start also shows no path.
     ''' </summary>
-    Private Sub ResetBsmPath(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearPathButton.Click
+    Private Sub ResetBsmPath(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemEleven.Click
 
         _previousTitle = Nothing
         BsmFileLabel.Text = Nothing
@@ -126,7 +128,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub CheckInstallation(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckInstallButton.Click
+    Private Sub CheckInstallation(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemEight.Click
 
         ' Application.StartupPath has no trailing backslash, so the appended name must begin with
         ' the separator. RunExecutableOutput uses the same path.
@@ -142,23 +144,23 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ShowRunDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RunDialogButton.Click
+    Private Sub ShowRunDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemThirteen.Click
 
-        frmRun.Show()
+        frmMainHEX.Show()
 
         ' An empty label counts as Nothing, so after ResetBsmPath the run window opens without a
         ' script.
         If Not BsmFileLabel.Text = Nothing Then
 
-            frmRun.OpenRun(BsmFileLabel.Text)
+            frmMainHEX.OpenRun(BsmFileLabel.Text)
 
         End If
 
     End Sub
 
-    Private Sub OpenHelp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpMenuButton.Click
+    Private Sub OpenHelp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemFive.Click
 
-        RunTarget(SharedHelpers.BuildTarget.Help)
+        RunBuildCommand(SharedHelpers.BuildAction.Help)
 
     End Sub
 
@@ -209,6 +211,19 @@ Partial Public Class frmMain
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Thread entry for a script that was just saved: takes its path from the settings, then builds.
+    ''' </summary>
+    Private Sub BuildSavedScript()
+        _bsmFilePath = SharedHelpers.IniFile.ReadString(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12427))
+        BuildExistingScript()
+    End Sub
+
+    Private Sub BuildExistingScript()
+        RunBuildCommand(SharedHelpers.BuildAction.Compile)
+        RunBuildCommand(SharedHelpers.BuildAction.Analyze)
     End Sub
 
     ''' <summary>

@@ -101,11 +101,11 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OnExitClick(sender As Object, e As EventArgs)
+    Private Sub OnExitClick(sender As Object, e As EventArgs) Handles SaveProjectItem.Click
         Application.Exit()
     End Sub
 
-    Private Sub OnRunClick(sender As Object, e As EventArgs) Handles btnCompile.Click
+    Private Sub OnRunClick(sender As Object, e As EventArgs) Handles ButtonOne.Click
 
         InputTextBox.Clear()
 
@@ -129,20 +129,20 @@ Partial Public Class frmMain
 
                         ' Stores the saved script path in the settings file under the same key
                         ' that the settings dialog handler uses.
-                        Dim writeboolFileChick As Boolean = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12427), svfd.FileName)
+                        Dim writeboolFileChick As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12427), svfd.FileName)
 
                         ' Editing is disabled before the worker thread starts, so the script
                         ' cannot change during the run.
                         DisableEditing()
 
-                        _saveThread = New Thread(AddressOf RunBTheADS)
+                        _saveThread = New Thread(AddressOf BuildSavedScript)
                         _saveThread.Start()
                     End If
                 Else
 
                     DisableEditing()
 
-                    _saveThread = New Thread(AddressOf succeed)
+                    _saveThread = New Thread(AddressOf BuildExistingScript)
                     _saveThread.Start()
 
                 End If
@@ -157,8 +157,8 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnBuildAllClick(sender As Object, e As EventArgs) Handles btnBuildAll.Click
-        StartBuild(SharedHelpers.BuildTarget.All)
+    Private Sub OnBuildAllClick(sender As Object, e As EventArgs) Handles MenuItemFifteen.Click
+        OpenLink(SharedHelpers.BuildTarget.All)
     End Sub
 
     ''' <summary>
@@ -168,66 +168,66 @@ Partial Public Class frmMain
     Private Sub OnEnableToggleChanged(sender As Object, e As EventArgs) Handles ArgumentCheck.CheckedChanged
         If ArgumentCheck.Checked Then
             ArgumentTextBox.Enabled = True
-            Dim written As Boolean = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5106), ArgumentCheck.Checked)
+            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5106), ArgumentCheck.Checked)
         Else
             ArgumentTextBox.Enabled = False
-            Dim written As Boolean = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5106), ArgumentCheck.Checked)
+            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5106), ArgumentCheck.Checked)
         End If
     End Sub
 
     Private Sub OnSettingCheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxOne.CheckedChanged
         If CheckBoxOne.Checked Then
-            Dim written As Boolean = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5008), CheckBoxOne.Checked)
+            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5008), CheckBoxOne.Checked)
         Else
-            Dim written As Boolean = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5008), CheckBoxOne.Checked)
+            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5008), CheckBoxOne.Checked)
         End If
     End Sub
 
     Private Sub OnSecondSettingCheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxTwo.CheckedChanged
         If CheckBoxTwo.Checked Then
-            Dim written As Boolean = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5052), CheckBoxTwo.Checked)
+            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5052), CheckBoxTwo.Checked)
         Else
-            Dim written As Boolean = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5052), CheckBoxTwo.Checked)
+            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5052), CheckBoxTwo.Checked)
         End If
     End Sub
 
     Private Sub OnOutputPathTextChanged(sender As Object, e As EventArgs) Handles ArgumentTextBox.TextChanged
         Try
             ' Runs on every keystroke. Write failures are ignored.
-            SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12523), ArgumentTextBox.Text)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12523), ArgumentTextBox.Text)
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub OnBuildReleaseClick(sender As Object, e As EventArgs) Handles btnBuildRelease.Click
-        StartBuild(SharedHelpers.BuildTarget.Release)
+    Private Sub OnBuildReleaseClick(sender As Object, e As EventArgs) Handles MenuItemTen.Click
+        OpenLink(SharedHelpers.BuildTarget.Release)
     End Sub
 
     Private Sub OnThirdSettingCheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxFive.CheckedChanged
         If CheckBoxFive.Checked Then
-            Dim written As Boolean = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4931), CheckBoxFive.Checked)
+            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4931), CheckBoxFive.Checked)
         Else
-            Dim written As Boolean = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4931), CheckBoxFive.Checked)
+            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4931), CheckBoxFive.Checked)
         End If
     End Sub
 
     Private Sub OnFourthSettingCheckedChanged(sender As Object, e As EventArgs) Handles AutoLoadCheckBox.CheckedChanged
         If AutoLoadCheckBox.Checked Then
-            SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4863), AutoLoadCheckBox.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4863), AutoLoadCheckBox.Checked)
         Else
-            SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4863), AutoLoadCheckBox.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4863), AutoLoadCheckBox.Checked)
         End If
     End Sub
 
     Private Sub OnFifthSettingCheckedChanged(sender As Object, e As EventArgs) Handles HtmlViewCheckBox.CheckedChanged
         If HtmlViewCheckBox.Checked Then
-            SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4439), HtmlViewCheckBox.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4439), HtmlViewCheckBox.Checked)
         Else
-            SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4439), HtmlViewCheckBox.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4439), HtmlViewCheckBox.Checked)
         End If
     End Sub
 
-    Private Sub OnLoadFileClick(sender As Object, e As EventArgs) Handles btnLoadFile.Click
+    Private Sub OnLoadFileClick(sender As Object, e As EventArgs) Handles MenuEntry10.Click
         If File.Exists(Application.StartupPath & ResourceStrings.ReadEncodedString(13804)) Then
             ' Reads a fixed file under the startup folder into the output box.
             InputTextBox.Text = File.ReadAllText(Application.StartupPath & ResourceStrings.ReadEncodedString(13804))
@@ -236,7 +236,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnShowOptionsClick(sender As Object, e As EventArgs) Handles btnShowOptions.Click
+    Private Sub OnShowOptionsClick(sender As Object, e As EventArgs) Handles OptionsItem.Click
         Dim result As DialogResult = My.Forms.frmOptions.ShowDialog()
     End Sub
 
@@ -248,29 +248,29 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnBrowseFileClick(sender As Object, e As EventArgs) Handles btnBrowseIn.Click
+    Private Sub OnBrowseFileClick(sender As Object, e As EventArgs) Handles ButtonFour.Click
         Dim OFD = New OpenFileDialog()
         OFD.Filter = ResourceStrings.ReadEncodedString(13916)
         If OFD.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Green text marks a path the user has chosen.
             BsmFileLabel.Text = OFD.FileName
             _previousTitle = OFD.FileName
-            SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12477), OFD.FileName)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12477), OFD.FileName)
             BsmFileLabel.ForeColor = System.Drawing.Color.Green
         End If
     End Sub
 
-    Private Sub OnBrowseFolderClick(sender As Object, e As EventArgs) Handles btnBrowseProj.Click
+    Private Sub OnBrowseFolderClick(sender As Object, e As EventArgs) Handles ButtonThree.Click
         Dim FBD = New FolderBrowserDialog
         If FBD.ShowDialog() = Windows.Forms.DialogResult.OK Then
             OutputFolderLabel.Text = FBD.SelectedPath
-            Dim writeboolFileChick As Boolean = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12498), FBD.SelectedPath)
+            Dim writeboolFileChick As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12498), FBD.SelectedPath)
             OutputFolderLabel.ForeColor = System.Drawing.Color.Green
         End If
     End Sub
 
 
-    Private Sub OnKillProcessesClick(sender As Object, e As EventArgs) Handles KillToolStripMenuItem.Click
+    Private Sub OnKillProcessesClick(sender As Object, e As EventArgs) Handles ActionButtonOne.Click
         ' Get process reference.
         Try
             ' Kills every process with the tool's name, including ones this editor did not start.
@@ -287,7 +287,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OnListProcessesClick(sender As Object, e As EventArgs)
+    Private Sub OnListProcessesClick(sender As Object, e As EventArgs) Handles MenuEntry06.Click
         Try
             Dim sprocess() As Process = Process.GetProcesses()
             For Each oneProc In sprocess
@@ -300,8 +300,8 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OnOpenSettingsClick(sender As Object, e As EventArgs) Handles ChickenSettingsToolStripMenuItem.Click
-        My.Forms.frmSettings.ShowDialog()
+    Private Sub OnOpenSettingsClick(sender As Object, e As EventArgs) Handles MenuItemSix.Click
+        My.Forms.frmBmsScripts.ShowDialog()
 
         ' Runs after the modal dialog closes. Setting _bsmFilePath lets the next run skip the save
         ' dialog and take the second thread path.
@@ -311,7 +311,7 @@ Partial Public Class frmMain
             _bsmFilePath = SharedHelpers.ServerUrl
             BsmPathLabel.ForeColor = System.Drawing.Color.Green
 
-            Dim writeboolFileChick As Boolean = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12427), SharedHelpers.ServerUrl)
+            Dim writeboolFileChick As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12427), SharedHelpers.ServerUrl)
         End If
 
     End Sub

@@ -9,11 +9,11 @@ Namespace Quick_BSM_Editor_GUI
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub ShowAbout(sender As Object, e As EventArgs) Handles ReportABugToolStripMenuItem.Click
+    Private Sub ShowAbout(sender As Object, e As EventArgs) Handles MenuEntry08.Click
         Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(13957) & SharedHelpers.FetchPageTitle(), MsgBoxStyle.Information)
     End Sub
 
-    Private Sub RunExternalTool(sender As Object, e As EventArgs)
+    Private Sub RunExternalTool(sender As Object, e As EventArgs) Handles SaveAsProjectItem.Click
 
         Dim p As New Process()
         p.StartInfo.UseShellExecute = False
@@ -31,7 +31,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OpenSelectedFile(sender As Object, e As EventArgs) Handles RunQBMSFileToolStripMenuItem.Click
+    Private Sub OpenSelectedFile(sender As Object, e As EventArgs) Handles MenuEntry01.Click
         If File.Exists(BsmFileLabel.Text) Then
             SharedHelpers.ReportPath = BsmFileLabel.Text
             Dim res As DialogResult = frmScriptRunning.ShowDialog()
@@ -40,7 +40,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OpenSelectedFileInViewer(sender As Object, e As EventArgs) Handles PushCodeToLocationToolStripMenuItem.Click
+    Private Sub OpenSelectedFileInViewer(sender As Object, e As EventArgs) Handles MenuEntry04.Click
         If File.Exists(BsmFileLabel.Text) Then
             SharedHelpers.ReportPath = BsmFileLabel.Text
             Dim res As DialogResult = frmLocationPusher.ShowDialog()
@@ -82,7 +82,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ClearBackupFiles(sender As Object, e As EventArgs) Handles ClearCahceToolStripMenuItem.Click
+    Private Sub ClearBackupFiles(sender As Object, e As EventArgs) Handles MenuItemNine.Click
 
         Dim r As Boolean = MessageBox.Show(ResourceStrings.ReadEncodedString(14079), ResourceStrings.ReadEncodedString(10161), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes
 
@@ -97,7 +97,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ClearLog(sender As Object, e As EventArgs) Handles NukeToolStripMenuItem.Click
+    Private Sub ClearLog(sender As Object, e As EventArgs) Handles MenuItemFour.Click
         Try
             BsmPathLabel.Text = vbNullString
 
@@ -108,7 +108,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OpenSelectedFileInEditor(sender As Object, e As EventArgs) Handles RunScriptToolStripMenuItem.Click
+    Private Sub OpenSelectedFileInEditor(sender As Object, e As EventArgs) Handles MenuEntry07.Click
         If File.Exists(BsmFileLabel.Text) Then
             SharedHelpers.ReportPath = BsmFileLabel.Text
             Dim res As DialogResult = frmScriptEditor.ShowDialog()
@@ -147,7 +147,7 @@ Partial Public Class frmMain
         HighlightSyntax(e)
     End Sub
 
-    Private Sub ShowVersion(sender As Object, e As EventArgs) Handles ShowVersionToolStripMenuItem.Click
+    Private Sub ShowVersion(sender As Object, e As EventArgs) Handles MenuEntry03.Click
         Dim ver As String = SharedHelpers.IniFile.ReadString(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(14625))
         Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(14640) & ver, MsgBoxStyle.Information)
     End Sub
@@ -167,7 +167,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub StartUpdateCheck(sender As Object, e As EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
+    Private Sub StartUpdateCheck(sender As Object, e As EventArgs) Handles MenuEntry12.Click
         InputTextBox.AppendText(ResourceStrings.ReadEncodedString(14996))
         Dim T As New Threading.Thread(AddressOf CheckForUpdates)
         T.Start()

@@ -10,11 +10,11 @@ Partial Public Class frmMain
     ''' Runs on every timer tick, so the line always reflects the current fields. Empty text boxes
     ''' add nothing because GetPrefixedText returns "" for them.
     ''' </summary>
-    Private Sub UpdateStatusText(ByVal sender As Object, ByVal e As EventArgs) Handles StatusTimer.Tick
+    Private Sub UpdateStatusText(ByVal sender As Object, ByVal e As EventArgs) Handles BackupTimer.Tick
         StatusLabel.Text = GetPrefixedText(Co1TextBox) & GetPrefixedText(Co2TextBox) & GetPrefixedText(Co3TextBox) & GetPrefixedText(Co4TextBox) & GetPrefixedText(Co5TextBox) & GetOptionIValue() & GetOptionGValue() & GetOptionBValue() & GetOptionAValue() & GetArgumentValue() & GetOptionDValue() & GetOptionCValue() & GetOptionEValue() & GetOptionGValue() & GetOptionFValue() & GetOptionHValue() & ResourceStrings.ReadEncodedString(13152) & _bsmFilePath & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13155) & ResourceStrings.ReadEncodedString(13152) & BsmFileLabel.Text & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13158) & OutputFolderLabel.Text & ResourceStrings.ReadEncodedString(13152)
     End Sub
 
-    Private Sub OpenOutputFolder(ByVal sender As Object, ByVal e As EventArgs) Handles OpenFolderButton.Click
+    Private Sub OpenOutputFolder(ByVal sender As Object, ByVal e As EventArgs) Handles MenuEntry13.Click
         ' With a folder path, Process.Start opens the folder through the shell, since
         ' UseShellExecute defaults to True on .NET Framework.
         Process.Start(OutputFolderLabel.Text)
@@ -23,7 +23,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Runs the helper with no window and copies everything it prints into InputTextBox.
     ''' </summary>
-    Private Sub RunProcessAndCapture(ByVal sender As Object, ByVal e As EventArgs) Handles RunHelperButton.Click
+    Private Sub RunProcessAndCapture(ByVal sender As Object, ByVal e As EventArgs) Handles QuickListItem.Click
         Dim myProcess As New Process
 
         Dim myProcessInfo As New ProcessStartInfo(Application.StartupPath & ResourceStrings.ReadEncodedString(12673))
@@ -59,11 +59,11 @@ Partial Public Class frmMain
     Private Sub LogTitleChange(ByVal sender As Object, ByVal e As EventArgs) Handles Co1TextBox.TextChanged
         ' The key matches the one LoadIniFile reads into Co1TextBox. Keep the pairs of keys and
         ' boxes in step in both places.
-        Dim TBVS = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12540), Co1TextBox.Text)
+        Dim TBVS = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12540), Co1TextBox.Text)
     End Sub
 
     Private Sub LogHeaderChange(ByVal sender As Object, ByVal e As EventArgs) Handles Co2TextBox.TextChanged
-        SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12555), Co2TextBox.Text)
+        SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12555), Co2TextBox.Text)
     End Sub
 
     ''' <summary>
@@ -79,18 +79,18 @@ Partial Public Class frmMain
     End Function
 
     Private Sub LogSubtitleChange(ByVal sender As Object, ByVal e As EventArgs) Handles Co3TextBox.TextChanged
-        Dim TwV = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12570), Co3TextBox.Text)
+        Dim TwV = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12570), Co3TextBox.Text)
     End Sub
 
     Private Sub LogVersionChange(ByVal sender As Object, ByVal e As EventArgs) Handles Co4TextBox.TextChanged
-        Dim vawf = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12585), Co4TextBox.Text)
+        Dim vawf = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12585), Co4TextBox.Text)
     End Sub
 
     Private Sub LogFooterChange(ByVal sender As Object, ByVal e As EventArgs) Handles Co5TextBox.TextChanged
-        Dim TAFaf = SharedHelpers.IniWriter.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12600), Co5TextBox.Text)
+        Dim TAFaf = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12600), Co5TextBox.Text)
     End Sub
 
-    Private Sub ShowHtmlFileSelector(ByVal sender As Object, ByVal e As EventArgs) Handles SelectHtmlButton.Click
+    Private Sub ShowHtmlFileSelector(ByVal sender As Object, ByVal e As EventArgs) Handles OpenHtmlFileItem.Click
         ' Lists only files directly in the output folder. It does not look in subfolders or filter
         ' by extension.
         Dim Dir As New IO.DirectoryInfo(OutputFolderLabel.Text)
@@ -113,7 +113,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ConfirmAndReset(ByVal sender As Object, ByVal e As EventArgs) Handles ResetButton.Click
+    Private Sub ConfirmAndReset(ByVal sender As Object, ByVal e As EventArgs) Handles MenuEntry16.Click
         If MessageBox.Show(ResourceStrings.ReadEncodedString(15777), ResourceStrings.ReadEncodedString(15941), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             ' Clears the project state that LoadIniFile fills in. CachedPageText is cleared too,
             ' so the reset leaves no stored project path.
@@ -127,7 +127,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub BrowseForProjectFile(ByVal sender As Object, ByVal e As EventArgs) Handles LoadProjectButton.Click
+    Private Sub BrowseForProjectFile(ByVal sender As Object, ByVal e As EventArgs) Handles MenuEntry15.Click
         Dim fd As New OpenFileDialog
         fd.Filter = ResourceStrings.ReadEncodedString(15964)
 
@@ -214,12 +214,39 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OpenPrimaryLink(ByVal sender As Object, ByVal e As EventArgs) Handles PrimaryLinkButton.Click
+    Private Sub OpenPrimaryLink(ByVal sender As Object, ByVal e As EventArgs) Handles MenuEntry11.Click
         OpenLink(SharedHelpers.BuildTarget.Primary)
     End Sub
 
-    Private Sub OpenSecondaryLink(ByVal sender As Object, ByVal e As EventArgs) Handles SecondaryLinkButton.Click
+    Private Sub OpenSecondaryLink(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemTwo.Click
         OpenLink(SharedHelpers.BuildTarget.Secondary)
+    End Sub
+
+    Private Sub SaveEditorText(ByVal sender As Object, ByVal e As EventArgs) Handles AutoSaveTimer.Tick
+        File.WriteAllText(_bsmFilePath, CodeEditor.Text)
+    End Sub
+
+    Private Sub ShowTextEditorSettings(ByVal sender As Object, ByVal e As EventArgs) Handles MenuEntry05.Click
+        My.Forms.frmTextEditorSettings.ShowDialog()
+    End Sub
+
+    Private Sub ShowCheckSystem(ByVal sender As Object, ByVal e As EventArgs) Handles MenuEntry02.Click
+        My.Forms.frmCheckSystem.ShowDialog()
+    End Sub
+
+    Private Sub ShowAboutBox(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItemTwelve.Click
+        My.Forms.frmAbout.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' The Options dialog's "save when closing" saves the script as the auto-save timer does.
+    ''' </summary>
+    Private Sub SaveOnClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If SharedHelpers.IniFile.ReadBoolean("General", "chbAutoSaveClose") AndAlso Not _bsmFilePath = Nothing Then SaveEditorText(sender, e)
+    End Sub
+
+    Private Sub RunToolOnShown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        If SharedHelpers.IniFile.ReadBoolean("General", "chbAutoQBMS") Then RunExternalTool(sender, e)
     End Sub
 End Class
 End Namespace

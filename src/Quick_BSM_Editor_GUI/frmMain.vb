@@ -91,14 +91,14 @@ Partial Public Class frmMain
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NewProjectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenProjectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents SaveProjectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SaveAsProjectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
-    Friend WithEvents ilMenu As System.Windows.Forms.ImageList
-    Friend WithEvents QuickListOfCommandToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SaveProjectItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveAsProjectItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IconImageList As System.Windows.Forms.ImageList
+    Friend WithEvents MenuImageList As System.Windows.Forms.ImageList
+    Friend WithEvents QuickListItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeparatorThree As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OptionsItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents txtCO2 As System.Windows.Forms.TextBox
     Friend WithEvents txtCO1 As System.Windows.Forms.TextBox
     Friend WithEvents Label7 As System.Windows.Forms.Label
@@ -113,8 +113,8 @@ Partial Public Class frmMain
     Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
     Friend WithEvents chbHTMLview As System.Windows.Forms.CheckBox
     Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents OpenHTMLFileSelectorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeparatorNine As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OpenHtmlFileItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tAutoSave As System.Windows.Forms.Timer
 
 #Region "Form's Code"

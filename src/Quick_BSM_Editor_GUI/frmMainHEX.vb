@@ -112,6 +112,7 @@ Public Class frmMainHEX
             _findForm.FindOptions = _findOptions
             _findForm.Show(Me)
         Else
+            _findForm.Visible = True
             _findForm.Focus()
         End If
         Return _findForm

@@ -19,7 +19,7 @@ Public Class frmTextEditorSettings
             Next
             ' Drops the trailing separator, so the keywords "if" and "for" are stored as "if|for".
             OutputString = OutputString.Substring(0, OutputString.Length - 1)
-            SharedHelpers.IniWriter.Write("SOFTWARE\SynoFen.com\Quick BMS Editor\", "AutoCompleteKeyWords", OutputString)
+            SharedHelpers.IniFile.Write("SOFTWARE\SynoFen.com\Quick BMS Editor\", "AutoCompleteKeyWords", OutputString)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
@@ -33,7 +33,7 @@ Public Class frmTextEditorSettings
     End Sub
 
     Private Sub frmTextEditorSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim ts As String = SharedHelpers.IniWriter.ReadString("SOFTWARE\SynoFen.com\Quick BMS Editor\", "AutoCompleteKeyWords")
+        Dim ts As String = SharedHelpers.IniFile.ReadString("SOFTWARE\SynoFen.com\Quick BMS Editor\", "AutoCompleteKeyWords")
         ' Splits on the same "|" that SaveSettings joins with. An empty stored string yields one
         ' empty keyword.
         For Each k As String In ts.Split("|"c)

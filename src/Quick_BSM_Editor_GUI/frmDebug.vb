@@ -1,0 +1,7 @@
+Namespace Quick_BSM_Editor_GUI
+''' <summary>
+''' Shows the extraction tool's output while the main window's CheckBoxSix is on.
+''' </summary>
+Public Class frmDebug
+End Class
+End Namespace

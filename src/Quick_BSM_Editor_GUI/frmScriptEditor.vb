@@ -1,0 +1,33 @@
+Imports System.IO
+Imports Helpers
+
+Namespace Quick_BSM_Editor_GUI
+''' <summary>
+''' Writes the bytes of the file at SharedHelpers.ReportPath from the offset entered, as many as
+''' the length entered or up to the end of the file, to a new file the user names.
+''' </summary>
+Public Class frmScriptEditor
+
+    Private Sub frmScriptEditor_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
+        If Not Visible Then Return
+        FileLabel.Text = SharedHelpers.ReportPath
+        ResultLabel.Text = "Size: " & New FileInfo(SharedHelpers.ReportPath).Length & " bytes"
+    End Sub
+
+    Private Sub CutButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CutButton.Click
+        Dim source As Byte() = File.ReadAllBytes(SharedHelpers.ReportPath)
+        Dim offset As Long = CLng(OffsetBox.Value)
+        If offset >= source.Length Then
+            ResultLabel.Text = "The offset lies past the end of the file (" & source.Length & " bytes)."
+            Return
+        End If
+        Dim saveDialog As New SaveFileDialog
+        If saveDialog.ShowDialog(Me) <> DialogResult.OK Then Return
+        Dim count As Integer = CInt(Math.Min(CLng(LengthBox.Value), source.Length - offset))
+        Using target As FileStream = File.Create(saveDialog.FileName)
+            target.Write(source, CInt(offset), count)
+        End Using
+        ResultLabel.Text = "Wrote " & count & " bytes to " & saveDialog.FileName
+    End Sub
+End Class
+End Namespace
