@@ -42,7 +42,7 @@ Namespace FastColoredTextBoxNS
         End Sub
 
         ''' <summary>Gives the characters from start on the style's colours and font style.</summary>
-        Friend Sub Paint(ByVal start As Integer, ByVal length As Integer, ByVal style As TextStyle)
+        Friend Sub PaintRange(ByVal start As Integer, ByVal length As Integer, ByVal style As TextStyle)
             Dim keepStart As Integer = SelectionStart, keepLength As Integer = SelectionLength
             _highlighting = True
             Try
@@ -119,7 +119,7 @@ Namespace FastColoredTextBoxNS
         ''' <summary>Takes the styles off the range: its text shows in the box's own colour and font.</summary>
         Public Sub ClearStyle(ByVal ParamArray styles As Style())
             If Length = 0 Then Return
-            _box.Paint(Start, Length, Nothing)
+            _box.PaintRange(Start, Length, Nothing)
             For i As Integer = Start To Math.Min(Start + Length, _box.Styled.Length) - 1
                 _box.Styled(i) = False
             Next
@@ -143,7 +143,7 @@ Namespace FastColoredTextBoxNS
                         _box.Styled(Start + i) = True
                         i += 1
                     End While
-                    If i > runStart Then _box.Paint(Start + runStart, i - runStart, CType(style, TextStyle))
+                    If i > runStart Then _box.PaintRange(Start + runStart, i - runStart, CType(style, TextStyle))
                     i += 1
                 End While
             Next
@@ -176,7 +176,7 @@ Namespace FastColoredTextBoxNS
 
         Private ReadOnly _box As FastColoredTextBox
         Public Property MinFragmentLength As Integer = 2
-        Public ReadOnly Property Items As New AutocompleteItems
+        Public Shadows ReadOnly Property Items As New AutocompleteItems
 
         Public Sub New(ByVal box As FastColoredTextBox)
             _box = box
