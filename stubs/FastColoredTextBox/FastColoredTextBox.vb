@@ -30,15 +30,51 @@ Namespace FastColoredTextBoxNS
 
         Public Sub New()
             AcceptsTab = True
-            WordWrap = False
             DetectUrls = False
         End Sub
+
+        ''' <summary>Setting the text replaces all of it, with the box's own font.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(ByVal value As String)
+                _replacing = True
+                MyBase.Text = value
+                _replacing = False
+            End Set
+        End Property
+        Private _replacing As Boolean
+        Private _lastText As String = ""
+        ''' <summary>The font style each character shows in, so the font is only set where it changes.</summary>
+        Private _fontStyles As FontStyle() = New FontStyle() {}
 
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             MyBase.OnTextChanged(e)
             If _highlighting Then Return
-            ReDim Styled(TextLength - 1)
-            RaiseEvent TextChanged(Me, New TextChangedEventArgs(New Range(Me, 0, TextLength)))
+            ' The changed range runs over the whole lines between what stayed the same at the
+            ' start and what stayed the same at the end.
+            Dim text As String = MyBase.Text
+            Dim prefix As Integer = 0, suffix As Integer = 0
+            If Not _replacing Then
+                While prefix < text.Length AndAlso prefix < _lastText.Length AndAlso text(prefix) = _lastText(prefix)
+                    prefix += 1
+                End While
+                While suffix < text.Length - prefix AndAlso suffix < _lastText.Length - prefix AndAlso text(text.Length - 1 - suffix) = _lastText(_lastText.Length - 1 - suffix)
+                    suffix += 1
+                End While
+            End If
+            ' Typed or appended text takes the font of the character before it.
+            Dim kept As FontStyle() = _fontStyles
+            _fontStyles = Enumerable.Repeat(If(prefix > 0, kept(prefix - 1), FontStyle.Regular), text.Length).ToArray()
+            Array.Copy(kept, 0, _fontStyles, 0, prefix)
+            Array.Copy(kept, kept.Length - suffix, _fontStyles, text.Length - suffix, suffix)
+            _lastText = text
+            Dim first As Integer = If(prefix = 0, 0, text.LastIndexOf(ControlChars.Lf, prefix - 1) + 1)
+            Dim last As Integer = text.IndexOf(ControlChars.Lf, text.Length - suffix)
+            If last < 0 Then last = text.Length
+            ReDim Styled(text.Length - 1)
+            RaiseEvent TextChanged(Me, New TextChangedEventArgs(New Range(Me, first, last - first)))
         End Sub
 
         ''' <summary>Gives the characters from start on the style's colours and font style.</summary>
@@ -47,14 +83,18 @@ Namespace FastColoredTextBoxNS
             _highlighting = True
             Try
                 [Select](start, length)
+                Dim wanted As FontStyle = If(style Is Nothing, FontStyle.Regular, style.FontStyle)
+                Dim fontChanges As Boolean = False
+                For i As Integer = start To start + length - 1
+                    If _fontStyles(i) <> wanted Then fontChanges = True : _fontStyles(i) = wanted
+                Next
+                If fontChanges Then SelectionFont = New Font(Font, wanted)
                 If style Is Nothing Then
                     MyBase.SelectionColor = ForeColor
                     SelectionBackColor = BackColor
-                    SelectionFont = Font
                 Else
                     If TypeOf style.ForeBrush Is SolidBrush Then MyBase.SelectionColor = CType(style.ForeBrush, SolidBrush).Color
                     If TypeOf style.BackgroundBrush Is SolidBrush Then SelectionBackColor = CType(style.BackgroundBrush, SolidBrush).Color
-                    SelectionFont = New Font(Font, style.FontStyle)
                 End If
                 [Select](keepStart, keepLength)
             Finally
@@ -112,7 +152,7 @@ Namespace FastColoredTextBoxNS
 
         Public ReadOnly Property Text As String
             Get
-                Return _box.Text.Substring(Start, Math.Min(Length, _box.TextLength - Start))
+                Return _box.Text.Substring(Start, Length)
             End Get
         End Property
 

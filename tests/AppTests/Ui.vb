@@ -104,7 +104,9 @@ Friend Module Ui
 
     ''' <summary>Clicks the window's button with this text.</summary>
     Public Function Click(ByVal buttonText As String) As Action(Of Form)
-        Return Sub(f) AllControls(f).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = buttonText).PerformClick()
+        Return Sub(f)
+                   AllControls(f).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = buttonText).PerformClick()
+               End Sub
     End Function
 
     ''' <summary>Answers a file dialog with this path.</summary>

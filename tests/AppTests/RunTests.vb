@@ -1,0 +1,139 @@
+''' <summary>Running the extraction tool from the main window, and the windows around it.</summary>
+Public Class RunTests
+
+    ''' <summary>Input file, script and output folder set in the settings, as a user leaves them.</summary>
+    Friend Shared Function OpenWithPaths(ParamArray more As String()) As frmMain
+        File.WriteAllBytes(Path.Combine(Work, "input.bin"), System.Text.Encoding.ASCII.GetBytes("HEADER ABC abc 0123"))
+        File.WriteAllText(Path.Combine(Work, "script.bms"), "get SIZE long")
+        Dim keys As String() = {"12477=" & Path.Combine(Work, "input.bin"), "12427=" & Path.Combine(Work, "script.bms"), "12498=" & Path.Combine(Work, "out")}
+        WriteIni(SettingsFile, {"[4029]"}.Concat(more).Concat(keys.Where(Function(k) Not more.Any(Function(m) m.Split("="c)(0) = k.Split("="c)(0)))).ToArray())
+        Dim main As frmMain = My.Forms.frmMain
+        main.Show()
+        Return main
+    End Function
+
+    ''' <summary>The tool's output as the log box shows it: each line ends with the line end (13204).</summary>
+    Friend Shared Function OutputLines(ByVal text As String) As String()
+        Return text.Split({"13204"}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    <Fact>
+    Public Sub ConvertRunsTheToolWithTheOptionsAndGivesEditingBack()
+        Ui.Run(Sub()
+                   Dim main As frmMain = OpenWithPaths("12540=RUNWAY7", "5008=True")
+                   main.BuildButton.PerformClick()
+                   Assert.False(main.CodeEditor.Enabled)
+                   Assert.True(WaitFor(Function() main.InputTextBox.Text.Contains("13163") AndAlso main.CodeEditor.Enabled))
+                   Dim lines As String() = OutputLines(main.InputTextBox.Text)
+                   Assert.Contains(lines, Function(l) l.StartsWith("13155RUNWAY7") AndAlso l.Contains("13118") AndAlso l.Contains(Path.Combine(Work, "script.bms")) AndAlso l.EndsWith("13158" & Path.Combine(Work, "out") & "13152"))
+                   Assert.Contains(lines, Function(l) l = "13163" & Path.Combine(Work, "script.bms") & "13178" & Path.Combine(Work, "input.bin") & "13178" & Path.Combine(Work, "out") & "13152")
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CustomModeAsksFirstAndRunsOnlyOnYes()
+        Ui.Run(Sub()
+                   Dim main As frmMain = OpenWithPaths()
+                   Using answers As New Answers(Click("No"), Click("Yes"))
+                       main.ButtonOne.PerformClick()
+                       Assert.True(main.CodeEditor.Enabled)
+                       main.ButtonOne.PerformClick()
+                       Assert.Equal(2, answers.Messages.Count)
+                   End Using
+                   Assert.True(WaitFor(Function() main.InputTextBox.Text.Contains("13163" & Path.Combine(Work, "script.bms")) AndAlso main.CodeEditor.Enabled))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConvertAndCustomModeRefuseWithoutAnOutputFolder()
+        Ui.Run(Sub()
+                   Dim main As frmMain = OpenWithPaths("12498=" & Path.Combine(Work, "missing"))
+                   Using answers As New Answers(Click("OK"), Click("OK"))
+                       main.BuildButton.PerformClick()
+                       main.ButtonOne.PerformClick()
+                       Assert.Equal({"12899", "12899"}, answers.Messages)
+                   End Using
+                   Assert.True(main.CodeEditor.Enabled)
+                   Assert.Equal("", main.InputTextBox.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StopGivesEditingBack()
+        Ui.Run(Sub()
+                   Dim main As frmMain = OpenWithPaths()
+                   main.BuildButton.PerformClick()
+                   Assert.True(main.ActionButtonOne.Visible)
+                   main.ActionButtonOne.PerformClick()
+                   Assert.True(main.CodeEditor.Enabled)
+                   Assert.False(main.ActionButtonOne.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheDebugWindowTakesTheOutputWhileItIsOn()
+        Ui.Run(Sub()
+                   Dim main As frmMain = OpenWithPaths()
+                   main.CheckBoxSix.Checked = True
+                   Assert.True(My.Forms.frmDebug.Visible)
+                   main.BuildButton.PerformClick()
+                   Assert.True(WaitFor(Function() My.Forms.frmDebug.txtDebug.Text.Contains("13163") AndAlso main.CodeEditor.Enabled))
+                   Assert.Equal("", main.InputTextBox.Text)
+                   main.CheckBoxSix.Checked = False
+                   Assert.False(My.Forms.frmDebug.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheStatusBarShowsTheCommandLine()
+        Ui.Run(Sub()
+                   Dim main As frmMain = OpenWithPaths("12555=DATE9")
+                   Assert.True(WaitFor(Function() main.StatusLabel.Text.StartsWith("13155DATE9") AndAlso main.StatusLabel.Text.Contains(Path.Combine(Work, "input.bin"))))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheToolCheckSaysWhetherTheToolIsThere()
+        Ui.Run(Sub()
+                   Dim main As frmMain = OpenWithPaths()
+                   Using answers As New Answers(Click("OK"), Click("OK"))
+                       main.MenuItemEight.PerformClick()
+                       File.Delete(Application.StartupPath & "12673")
+                       main.MenuItemEight.PerformClick()
+                       Assert.Equal({"12712", "12767"}, answers.Messages)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheCommandListAndTheBareRunShowWhatTheToolPrints()
+        Ui.Run(Sub()
+                   Dim main As frmMain = OpenWithPaths()
+                   main.QuickListItem.PerformClick()
+                   Assert.Equal("15655", main.InputTextBox.Text.Trim())
+                   Using answers As New Answers(Click("OK"))
+                       main.SaveAsProjectItem.PerformClick()
+                       Assert.StartsWith("usage:", answers.Messages.Single())
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheProcessListGoesIntoTheEditor()
+        Ui.Run(Sub()
+                   Dim main As frmMain = OpenWithPaths()
+                   main.CodeEditor.Clear()
+                   main.MenuEntry06.PerformClick()
+                   Assert.Contains(OutputLines(main.CodeEditor.Text), Function(l) l = Process.GetCurrentProcess().Id & "13155" & Process.GetCurrentProcess().ProcessName)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HelpRunsTheToolWithItsHelpArgument()
+        Ui.Run(Sub()
+                   Dim main As frmMain = OpenWithPaths()
+                   main.MenuItemFive.PerformClick()
+                   Assert.True(WaitFor(Function() main.InputTextBox.Text = "1318513204"))
+               End Sub)
+    End Sub
+End Class
