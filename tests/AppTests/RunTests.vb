@@ -1,12 +1,15 @@
 ''' <summary>Running the extraction tool from the main window, and the windows around it.</summary>
 Public Class RunTests
 
-    ''' <summary>Input file, script and output folder set in the settings, as a user leaves them.</summary>
+    ''' <summary>
+    ''' Input file, script and output folder set in the settings, as a user leaves them; more lines
+    ''' replace the keys they name, or follow them.
+    ''' </summary>
     Friend Shared Function OpenWithPaths(ParamArray more As String()) As frmMain
         File.WriteAllBytes(Path.Combine(Work, "input.bin"), System.Text.Encoding.ASCII.GetBytes("HEADER ABC abc 0123"))
         File.WriteAllText(Path.Combine(Work, "script.bms"), "get SIZE long")
         Dim keys As String() = {"12477=" & Path.Combine(Work, "input.bin"), "12427=" & Path.Combine(Work, "script.bms"), "12498=" & Path.Combine(Work, "out")}
-        WriteIni(SettingsFile, {"[4029]"}.Concat(more).Concat(keys.Where(Function(k) Not more.Any(Function(m) m.Split("="c)(0) = k.Split("="c)(0)))).ToArray())
+        WriteIni(SettingsFile, {"[4029]"}.Concat(keys.Where(Function(k) Not more.Any(Function(m) m.Split("="c)(0) = k.Split("="c)(0)))).Concat(more).ToArray())
         Dim main As frmMain = My.Forms.frmMain
         main.Show()
         Return main

@@ -81,14 +81,13 @@ Friend Module Ui
         End Sub
 
         Private Sub OnTick(ByVal sender As Object, ByVal e As EventArgs)
-            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If f.Modal AndAlso f.Visible AndAlso _seen.Add(f) AndAlso _answers.Count > 0 Then
-                    Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                    If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(f)))
-                    _answers.Dequeue()(f)
-                    Return
-                End If
-            Next
+            Dim top As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+            If top Is Nothing OrElse _answers.Count = 0 OrElse Not _seen.Add(top) Then Return
+            Dim text As FieldInfo = top.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(top)))
+            ' Posted, so that a window the answer opens gets its own answer.
+            Dim answer As Action(Of Form) = _answers.Dequeue()
+            top.BeginInvoke(New Action(Sub() answer(top)))
         End Sub
 
         Public ReadOnly Property Done As Boolean
