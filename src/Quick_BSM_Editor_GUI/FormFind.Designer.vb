@@ -32,7 +32,7 @@ Partial Class FormFind
         'HexRadioButton
         '
         Me.HexRadioButton.AutoSize = True
-        Me.HexRadioButton.Location = New System.Drawing.Point(72, 40)
+        Me.HexRadioButton.Location = New System.Drawing.Point(80, 40)
         Me.HexRadioButton.Name = "HexRadioButton"
         Me.HexRadioButton.TabIndex = 2
         Me.HexRadioButton.Text = "Hex (41 42 ...)"
@@ -40,7 +40,7 @@ Partial Class FormFind
         'MatchCaseCheckBox
         '
         Me.MatchCaseCheckBox.AutoSize = True
-        Me.MatchCaseCheckBox.Location = New System.Drawing.Point(190, 40)
+        Me.MatchCaseCheckBox.Location = New System.Drawing.Point(200, 40)
         Me.MatchCaseCheckBox.Name = "MatchCaseCheckBox"
         Me.MatchCaseCheckBox.TabIndex = 3
         Me.MatchCaseCheckBox.Text = "Match case"
