@@ -223,7 +223,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub SaveEditorText(ByVal sender As Object, ByVal e As EventArgs) Handles AutoSaveTimer.Tick
-        File.WriteAllText(_bsmFilePath, CodeEditor.Text)
+        If Not _bsmFilePath = Nothing Then File.WriteAllText(_bsmFilePath, CodeEditor.Text)
     End Sub
 
     Private Sub ShowTextEditorSettings(ByVal sender As Object, ByVal e As EventArgs) Handles MenuEntry05.Click

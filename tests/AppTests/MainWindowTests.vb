@@ -68,6 +68,12 @@ Public Class MainWindowTests
                    Dim main As frmMain = RunTests.OpenWithPaths("12615=True", "12638=1")
                    main.CodeEditor.Text = "get NAME string"
                    Assert.True(WaitFor(Function() File.ReadAllText(Path.Combine(Work, "script.bms")) = "get NAME string", 5000))
+                   ' With the script forgotten the timer goes on ticking and saves nothing.
+                   Using answers As New Answers(Click("Yes"))
+                       main.MenuEntry16.PerformClick()
+                   End Using
+                   WaitFor(Function() False, 2500)
+                   Assert.True(main.Visible)
                End Sub)
     End Sub
 
