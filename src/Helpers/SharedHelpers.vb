@@ -35,6 +35,16 @@ Module SharedHelpers
         End Select
     End Sub
 
+    ''' <summary>
+    ''' The number that stands typed in the box. Mono's NumericUpDown can keep its old Value after
+    ''' a single typed change when the button is clicked, so the box takes its text here first.
+    ''' </summary>
+    Public Function TypedValue(ByVal box As NumericUpDown) As Decimal
+        Dim typed As Decimal
+        If Decimal.TryParse(box.Text, typed) Then box.Value = Math.Max(box.Minimum, Math.Min(box.Maximum, typed))
+        Return box.Value
+    End Function
+
     Public Function JoinSplitParts(ByVal input As String) As String
         ' Regex.Split removes every match of the pattern, and joining with Nothing puts the
         ' remaining pieces back together with no separator.

@@ -22,10 +22,10 @@ Partial Class FormFind
         '
         'TextRadioButton
         '
-        Me.TextRadioButton.AutoSize = True
         Me.TextRadioButton.Checked = True
         Me.TextRadioButton.Location = New System.Drawing.Point(12, 40)
         Me.TextRadioButton.Name = "TextRadioButton"
+        Me.TextRadioButton.Size = New System.Drawing.Size(60, 24)
         Me.TextRadioButton.TabIndex = 1
         Me.TextRadioButton.Text = "Text"
         '

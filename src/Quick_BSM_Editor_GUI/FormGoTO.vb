@@ -13,7 +13,7 @@ Public Class FormGoTO
     End Sub
 
     Public Function GetByteIndex() As Long
-        Return CLng(ByteIndexBox.Value)
+        Return CLng(Helpers.SharedHelpers.TypedValue(ByteIndexBox))
     End Function
 End Class
 End Namespace

@@ -18,7 +18,7 @@ Public Class frmLocationPusher
     Private Sub SetSizeButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SetSizeButton.Click
         Try
             Using stream As New FileStream(SharedHelpers.ReportPath, FileMode.Open, FileAccess.Write)
-                stream.SetLength(CLng(NewSizeBox.Value))
+                stream.SetLength(CLng(SharedHelpers.TypedValue(NewSizeBox)))
             End Using
             ShowSize()
         Catch ex As IOException

@@ -16,14 +16,14 @@ Public Class frmScriptEditor
 
     Private Sub CutButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CutButton.Click
         Dim source As Byte() = File.ReadAllBytes(SharedHelpers.ReportPath)
-        Dim offset As Long = CLng(OffsetBox.Value)
+        Dim offset As Long = CLng(SharedHelpers.TypedValue(OffsetBox))
         If offset >= source.Length Then
             ResultLabel.Text = "The offset lies past the end of the file (" & source.Length & " bytes)."
             Return
         End If
         Dim saveDialog As New SaveFileDialog
         If saveDialog.ShowDialog(Me) <> DialogResult.OK Then Return
-        Dim count As Integer = CInt(Math.Min(CLng(LengthBox.Value), source.Length - offset))
+        Dim count As Integer = CInt(Math.Min(CLng(SharedHelpers.TypedValue(LengthBox)), source.Length - offset))
         Using target As FileStream = File.Create(saveDialog.FileName)
             target.Write(source, CInt(offset), count)
         End Using

@@ -155,6 +155,7 @@ Public Class ToolWindowTests
                    Assert.Equal(19, hex.HexEditor.ByteProvider.Length)
                    Member(Of ToolStripMenuItem)(hex, "findToolStripMenuItem").PerformClick()
                    Dim find As FormFind = Member(Of FormFind)(hex, "_findForm")
+                   Assert.False(find.TextRadioButton.Bounds.IntersectsWith(find.HexRadioButton.Bounds))
                    find.FindTextBox.Text = "abc"
                    find.FindNextButton.PerformClick()
                    Assert.Equal(7, hex.HexEditor.SelectionStart)
@@ -172,8 +173,9 @@ Public Class ToolWindowTests
                    find.Close()
                    Member(Of ToolStripMenuItem)(hex, "findToolStripMenuItem").PerformClick()
                    Assert.True(find.Visible)
+                   hex.HexEditor.SelectionStart = 0
                    Using answers As New Answers(Sub(f)
-                                                    CType(f, FormGoTO).ByteIndexBox.Value = 4
+                                                    CType(f, FormGoTO).ByteIndexBox.Text = "4"
                                                     CType(f, FormGoTO).OkButton.PerformClick()
                                                 End Sub)
                        Member(Of ToolStripMenuItem)(hex, "goToToolStripMenuItem").PerformClick()
@@ -217,13 +219,15 @@ Public Class ToolWindowTests
                                                     f.Close()
                                                 End Sub, Sub(f)
                                                              Dim cutter As frmScriptEditor = CType(f, frmScriptEditor)
-                                                             cutter.OffsetBox.Value = 7
-                                                             cutter.LengthBox.Value = 3
+                                                             cutter.OffsetBox.Text = "7"
+                                                             cutter.LengthBox.Text = "3"
                                                              cutter.CutButton.PerformClick()
                                                              f.Close()
                                                          End Sub, Choose(piece), Sub(f)
                                                                                      Dim sizer As frmLocationPusher = CType(f, frmLocationPusher)
-                                                                                     sizer.NewSizeBox.Value = 5
+                                                                                     sizer.NewSizeBox.Text = "6"
+                                                                                     sizer.SetSizeButton.PerformClick()
+                                                                                     sizer.NewSizeBox.Text = "5"
                                                                                      sizer.SetSizeButton.PerformClick()
                                                                                      f.Close()
                                                                                  End Sub)
