@@ -242,7 +242,7 @@ Partial Public Class frmMain
     ''' The Options dialog's "save when closing" saves the script as the auto-save timer does.
     ''' </summary>
     Private Sub SaveOnClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        If SharedHelpers.IniFile.ReadBoolean("General", "chbAutoSaveClose") AndAlso Not _bsmFilePath = Nothing Then SaveEditorText(sender, e)
+        If SharedHelpers.IniFile.ReadBoolean("General", "chbAutoSaveClose") Then SaveEditorText(sender, e)
     End Sub
 
     Private Sub RunToolOnShown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
