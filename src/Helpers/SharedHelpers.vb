@@ -62,9 +62,8 @@ Module SharedHelpers
             ' caught below.
             Return JoinSplitParts(parts(1))
         Catch ex As Exception
-            ' Any failure returns the exception message as if it were the title, so callers can't
-            ' tell an error from a title by the return type.
-            Return ex.Message
+            ' Any failure returns Nothing: no title is known.
+            Return Nothing
         End Try
     End Function
 
@@ -110,6 +109,8 @@ Module SharedHelpers
         ' For example, a 100x40 button gets an 88x35 highlight at (6,0).
         canvas.FillEllipse(glowBrush, New System.Drawing.Rectangle(6, 0, button.Width - 12, button.Height - 5))
         button.BackgroundImage = bg
+        ' The region and the bitmap keep copies of what they were given; the rest is released.
+        canvas.Dispose() : baseBrush.Dispose() : glowBrush.Dispose() : glowPath.Dispose() : outline.Dispose()
     End Sub
 
     Public IniFileName As String = ResourceStrings.ReadEncodedString(20267)
@@ -139,8 +140,11 @@ Module SharedHelpers
             Dim content As String
             request = System.Net.WebRequest.Create(url)
             response = request.GetResponse()
-            reader = New System.IO.StreamReader(response.GetResponseStream())
-            content = reader.ReadToEnd()
+            ' Closing the response closes its stream and the connection, also when reading fails.
+            Using response
+                reader = New System.IO.StreamReader(response.GetResponseStream())
+                content = reader.ReadToEnd()
+            End Using
             DownloadText = content
         Catch ex As Exception
             ' On any failure the user sees a message box and Nothing is returned.

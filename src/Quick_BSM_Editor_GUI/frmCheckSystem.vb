@@ -156,13 +156,13 @@ Public Class frmCheckSystem
             Check_9 = False
         End If
 
-        ' The two language rows are added only when the Translations row reported OK. Otherwise
-        ' the list ends at that row.
+        ' The two language rows, for the files inside Translations, are added only when the
+        ' Translations row reported OK. Otherwise the list ends at that row.
         If Check_9 = True Then
 
             Thread.Sleep(250)
 
-            If File.Exists(Path & "Fallback.ini") = True Then
+            If File.Exists(Path & "Translations/Fallback.ini") = True Then
                 Dim Check_9_2 As ListViewItem = CheckSystemListView.Items.Add("")
                 Check_9_2.UseItemStyleForSubItems = False
                 Check_9_2.SubItems.Add("Fallback.ini")
@@ -176,7 +176,7 @@ Public Class frmCheckSystem
 
             Thread.Sleep(250)
 
-            If File.Exists(Path & "German.ini") = True Then
+            If File.Exists(Path & "Translations/German.ini") = True Then
                 Dim Check_9_3 As ListViewItem = CheckSystemListView.Items.Add("")
                 Check_9_3.UseItemStyleForSubItems = False
                 Check_9_3.SubItems.Add("German.ini")

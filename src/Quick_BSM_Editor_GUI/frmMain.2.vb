@@ -43,13 +43,14 @@ Partial Public Class frmMain
 
         End If
 
-        ' The build runs on threads started in SaveScript. With this set to False, WinForms no
-        ' longer checks which thread touches a control, so calls from those threads are not
-        ' rejected.
+        ' The build runs on threads started in SaveScript, which hand their work on the controls
+        ' to the UI thread. With this set to False, WinForms no longer checks which thread
+        ' touches a control.
         Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
 
-        ' Appends the settings file name to the window title.
+        ' Appends IniFileName to the window title. A loaded project's file name follows it.
         Text += SharedHelpers.IniFileName
+        _baseTitle = Text
 
         BsmFileLabel.Text = SharedHelpers.IniFile.ReadString(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12477))
         _previousTitle = LabelThree.Text
@@ -168,9 +169,10 @@ Partial Public Class frmMain
 
         InputTextBox.Clear()
 
-        ' All three paths must exist before a build starts: the script file, the loaded script
-        ' path and the output folder. BsmPathLabel is only filled at load when its file exists.
-        If File.Exists(BsmFileLabel.Text) AndAlso File.Exists(BsmPathLabel.Text) AndAlso Directory.Exists(OutputFolderLabel.Text) Then
+        ' The input file and the output folder must exist before a build starts, and so must the
+        ' loaded script path when there is one. BsmPathLabel is only filled at load when its file
+        ' exists. With no script path, the save dialog below asks for one.
+        If File.Exists(BsmFileLabel.Text) AndAlso (_bsmFilePath = Nothing OrElse File.Exists(BsmPathLabel.Text)) AndAlso Directory.Exists(OutputFolderLabel.Text) Then
 
             ' Without a loaded script path, the editor text is first saved to a file the user
             ' picks. That file is stored under the same key read into _bsmFilePath at load, so it
@@ -221,9 +223,13 @@ Partial Public Class frmMain
         BuildExistingScript()
     End Sub
 
+    ''' <summary>
+    ''' Thread entry for a build. The command is read from the form's controls, so it is built and
+    ''' started on the UI thread.
+    ''' </summary>
     Private Sub BuildExistingScript()
-        RunBuildCommand(SharedHelpers.BuildAction.Compile)
-        RunBuildCommand(SharedHelpers.BuildAction.Analyze)
+        Invoke(Sub() RunBuildCommand(SharedHelpers.BuildAction.Compile))
+        Invoke(Sub() RunBuildCommand(SharedHelpers.BuildAction.Analyze))
     End Sub
 
     ''' <summary>
@@ -403,6 +409,8 @@ Partial Public Class frmMain
         Using reader As StreamReader = proc.StandardOutput
             output = reader.ReadToEnd()
         End Using
+        proc.WaitForExit()
+        proc.Dispose()
 
         Return output
 

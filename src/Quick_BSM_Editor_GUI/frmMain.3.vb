@@ -13,7 +13,7 @@ Partial Public Class frmMain
     Private Sub RunBuildCommand(action As SharedHelpers.BuildAction)
         Dim infoCommand As String
         If action = SharedHelpers.BuildAction.Compile Then
-            infoCommand = CStr(GetPrefixedText(Co1TextBox) & GetPrefixedText(Co2TextBox) & GetPrefixedText(Co3TextBox) & GetPrefixedText(Co4TextBox) & GetPrefixedText(Co5TextBox) & GetOptionIValue() & GetOptionGValue() & GetOptionBValue() & GetOptionAValue() & GetArgumentValue() & GetOptionDValue() & GetOptionCValue() & GetOptionEValue() & GetOptionGValue() & GetOptionFValue() & GetOptionHValue() & ResourceStrings.ReadEncodedString(13152) & _bsmFilePath & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13155) & ResourceStrings.ReadEncodedString(13152) & BsmFileLabel.Text & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13158) & OutputFolderLabel.Text & ResourceStrings.ReadEncodedString(13152))
+            infoCommand = CStr(GetPrefixedText(Co1TextBox) & GetPrefixedText(Co2TextBox) & GetPrefixedText(Co3TextBox) & GetPrefixedText(Co4TextBox) & GetPrefixedText(Co5TextBox) & GetOptionIValue() & GetOptionGValue() & GetOptionBValue() & GetOptionAValue() & GetArgumentValue() & GetOptionDValue() & GetOptionCValue() & GetOptionEValue() & GetOptionFValue() & GetOptionHValue() & ResourceStrings.ReadEncodedString(13152) & _bsmFilePath & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13155) & ResourceStrings.ReadEncodedString(13152) & BsmFileLabel.Text & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13158) & OutputFolderLabel.Text & ResourceStrings.ReadEncodedString(13152))
         ElseIf action = SharedHelpers.BuildAction.Analyze Then
             infoCommand = (ResourceStrings.ReadEncodedString(13163) & _bsmFilePath & ResourceStrings.ReadEncodedString(13178) & BsmFileLabel.Text & ResourceStrings.ReadEncodedString(13178) & OutputFolderLabel.Text & ResourceStrings.ReadEncodedString(13152))
         ElseIf action = SharedHelpers.BuildAction.Help Then
@@ -40,6 +40,14 @@ Partial Public Class frmMain
     ''' Called once per output line, and once more with Nothing when the tool's output ends.
     ''' </summary>
     Public Sub HelloMum(sender As Object, e As DataReceivedEventArgs)
+        If e.Data Is Nothing Then
+            ' The output has ended, but the tool may not have exited yet. A wait with no time
+            ' limit would also wait for this very output to end, so it is given one.
+            Dim tool As Process = DirectCast(sender, Process)
+            tool.WaitForExit(Integer.MaxValue)
+            RemoveHandler tool.OutputDataReceived, AddressOf HelloMum
+            tool.Dispose()
+        End If
         WriteOutputLine(e.Data)
     End Sub
 
@@ -67,6 +75,10 @@ Partial Public Class frmMain
                         My.Forms.frmDebug.txtDebug.AppendText(Message & ResourceStrings.ReadEncodedString(13204))
                     End If
                 End If
+            ElseIf InvokeRequired Then
+                ' The end of the output also arrives on the reader thread; the controls and the
+                ' file picker belong to the UI thread.
+                Invoke(New LogLineDelegate(AddressOf WriteOutputLine), Message)
             Else
 
                 ' Editing comes back only when no process with the tool's name is still running.
@@ -76,8 +88,8 @@ Partial Public Class frmMain
                     EnableEditing()
 
                     Dim d As New IO.DirectoryInfo(OutputFolderLabel.Text)
-                    ' If the output folder is missing, GetFiles throws and the catch below skips
-                    ' the file list without a message.
+                    ' If the output folder is missing, GetFiles throws and the catch below shows
+                    ' the message instead of the file list.
                     Dim Files As IO.FileInfo() = d.GetFiles()
 
                     Dim stringList As New List(Of String)
@@ -97,7 +109,7 @@ Partial Public Class frmMain
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -109,8 +121,9 @@ Partial Public Class frmMain
 
         InputTextBox.Clear()
 
-        ' All three paths must exist before anything is saved or run.
-        Dim ProceedWithCompile As Boolean = (File.Exists(BsmFileLabel.Text) AndAlso File.Exists(BsmPathLabel.Text) AndAlso IO.Directory.Exists(OutputFolderLabel.Text))
+        ' The paths must exist before anything is saved or run; a script path only when one is
+        ' known, as the save dialog below asks for it otherwise.
+        Dim ProceedWithCompile As Boolean = (File.Exists(BsmFileLabel.Text) AndAlso (_bsmFilePath = Nothing OrElse File.Exists(BsmPathLabel.Text)) AndAlso IO.Directory.Exists(OutputFolderLabel.Text))
 
         If ProceedWithCompile = True Then
             If MessageBox.Show(ResourceStrings.ReadEncodedString(13209), ResourceStrings.ReadEncodedString(13767), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
@@ -274,16 +287,20 @@ Partial Public Class frmMain
         ' Get process reference.
         Try
             ' Kills every process with the tool's name, including ones this editor did not start.
-            ' The first failure skips the remaining kills and EnableEditing.
+            ' One that has exited meanwhile is passed over; any other failure is shown and skips
+            ' the remaining kills and EnableEditing.
             Dim isCode = Process.GetProcessesByName(ResourceStrings.ReadEncodedString(12351))
             For Each oneProcess In isCode
-                oneProcess.Kill()
+                Try
+                    oneProcess.Kill()
+                Catch ex As InvalidOperationException
+                End Try
             Next
 
             EnableEditing()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 

@@ -24,9 +24,12 @@ Partial Public Class frmMain
         p.StartInfo.Arguments = ""
         p.StartInfo.CreateNoWindow = True
         Dim k = p.Start()
-
-        p.WaitForExit()
+        ' Both pipes are read while the tool runs, so it never waits on a full one: the error
+        ' stream is read and left unshown, the output is read to its end before the wait.
+        p.BeginErrorReadLine()
         Dim y = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        p.Dispose()
         Dim strResult As MsgBoxResult = MsgBox(y)
 
     End Sub
@@ -155,15 +158,17 @@ Partial Public Class frmMain
     Private Sub CheckForUpdates()
         Dim CheckVer As String = SharedHelpers.IniFile.ReadString(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(14625))
         Dim LatestVer As String = CStr(SharedHelpers.FetchPageTitle())
+        ' With no latest version known (the download failed and said so), nothing is offered.
+        If LatestVer = Nothing Then Return
         If Not CheckVer.Trim = LatestVer.Trim Then
             If MessageBox.Show(ResourceStrings.ReadEncodedString(14697), ResourceStrings.ReadEncodedString(14806), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                InputTextBox.AppendText(ResourceStrings.ReadEncodedString(14829))
+                Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(14829)))
                 UpdateQBMS()
             Else
-                InputTextBox.AppendText(ResourceStrings.ReadEncodedString(14864))
+                Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(14864)))
             End If
         Else
-            InputTextBox.AppendText(ResourceStrings.ReadEncodedString(14905))
+            Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(14905)))
         End If
     End Sub
 
@@ -188,22 +193,22 @@ Partial Public Class frmMain
             If File.Exists(tempPath) Then
                 File.Delete(tempPath)
             End If
-            InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15207))
+            Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15207)))
             My.Computer.Network.DownloadFile(downloadurl, tempPath)
             Dim fi = FileIO.FileSystem.GetFileInfo(tempPath)
             newPath = fi.Directory.ToString
-            InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15264))
+            Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15264)))
             ZipExtract.Extract(tempPath, newPath, False)
             SharedHelpers.WaitMilliseconds(200)
             File.Copy(Application.StartupPath & ResourceStrings.ReadEncodedString(15311), Application.StartupPath & ResourceStrings.ReadEncodedString(15348), True)
             File.Copy(Application.StartupPath & ResourceStrings.ReadEncodedString(15387), Application.StartupPath & ResourceStrings.ReadEncodedString(15424), True)
-            InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15463))
+            Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15463)))
             Directory.Delete(Application.StartupPath & ResourceStrings.ReadEncodedString(15508), True)
             SharedHelpers.WaitMilliseconds(250)
             Directory.CreateDirectory(Application.StartupPath & ResourceStrings.ReadEncodedString(15508))
-            InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15519))
+            Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15519)))
             SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(14625), SharedHelpers.FetchPageTitle())
-            InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15583))
+            Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15583)))
             Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(15622), MsgBoxStyle.Information)
         Catch ex As Exception
             Dim Y As DialogResult = MessageBox.Show(ex.Message)

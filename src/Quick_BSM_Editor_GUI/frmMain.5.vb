@@ -11,7 +11,7 @@ Partial Public Class frmMain
     ''' add nothing because GetPrefixedText returns "" for them.
     ''' </summary>
     Private Sub UpdateStatusText(ByVal sender As Object, ByVal e As EventArgs) Handles BackupTimer.Tick
-        StatusLabel.Text = GetPrefixedText(Co1TextBox) & GetPrefixedText(Co2TextBox) & GetPrefixedText(Co3TextBox) & GetPrefixedText(Co4TextBox) & GetPrefixedText(Co5TextBox) & GetOptionIValue() & GetOptionGValue() & GetOptionBValue() & GetOptionAValue() & GetArgumentValue() & GetOptionDValue() & GetOptionCValue() & GetOptionEValue() & GetOptionGValue() & GetOptionFValue() & GetOptionHValue() & ResourceStrings.ReadEncodedString(13152) & _bsmFilePath & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13155) & ResourceStrings.ReadEncodedString(13152) & BsmFileLabel.Text & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13158) & OutputFolderLabel.Text & ResourceStrings.ReadEncodedString(13152)
+        StatusLabel.Text = GetPrefixedText(Co1TextBox) & GetPrefixedText(Co2TextBox) & GetPrefixedText(Co3TextBox) & GetPrefixedText(Co4TextBox) & GetPrefixedText(Co5TextBox) & GetOptionIValue() & GetOptionGValue() & GetOptionBValue() & GetOptionAValue() & GetArgumentValue() & GetOptionDValue() & GetOptionCValue() & GetOptionEValue() & GetOptionFValue() & GetOptionHValue() & ResourceStrings.ReadEncodedString(13152) & _bsmFilePath & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13155) & ResourceStrings.ReadEncodedString(13152) & BsmFileLabel.Text & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13158) & OutputFolderLabel.Text & ResourceStrings.ReadEncodedString(13152)
     End Sub
 
     Private Sub OpenOutputFolder(ByVal sender As Object, ByVal e As EventArgs) Handles MenuEntry13.Click
@@ -47,6 +47,7 @@ Partial Public Class frmMain
             ' not respond while the helper runs.
             myString = myStreamReader.ReadToEnd
         End Using
+        myProcess.Dispose()
 
         InputTextBox.Text = myString.ToString
 
@@ -92,7 +93,8 @@ Partial Public Class frmMain
 
     Private Sub ShowHtmlFileSelector(ByVal sender As Object, ByVal e As EventArgs) Handles OpenHtmlFileItem.Click
         ' Lists only files directly in the output folder. It does not look in subfolders or filter
-        ' by extension.
+        ' by extension. With no output folder there are no files either.
+        If Not Directory.Exists(OutputFolderLabel.Text) Then MsgBox(ResourceStrings.ReadEncodedString(15660), MsgBoxStyle.Critical) : Return
         Dim Dir As New IO.DirectoryInfo(OutputFolderLabel.Text)
         Dim DirF As IO.FileInfo() = Dir.GetFiles()
         Dim DirFA As IO.FileInfo
@@ -141,7 +143,7 @@ Partial Public Class frmMain
             ' The path is stored before loading, so it is set even if loading shows an error.
             SharedHelpers.CachedPageText = fd.FileName
             LoadIniFile(fd.FileName)
-            Text = Text & ResourceStrings.ReadEncodedString(16038) & Path.GetFileName(fd.FileName)
+            Text = _baseTitle & ResourceStrings.ReadEncodedString(16038) & Path.GetFileName(fd.FileName)
         End If
     End Sub
 

@@ -122,6 +122,7 @@ Partial Public Class frmMain
     Dim _process As System.Diagnostics.Process = New System.Diagnostics.Process()
     Dim _bsmFilePath As String = Nothing
     Dim _previousTitle As String = Nothing
+    Dim _baseTitle As String = Nothing
     Dim _archivePath As String = Nothing
     Dim _outputPath As String
     Dim _saveThread As System.Threading.Thread

@@ -71,7 +71,9 @@ Public Class frmMainHEX
     ''' <param name="sender">The source of the event.</param>
     ''' <param name="e">A <see cref="System.Windows.Forms.FormClosingEventArgs"/> that contains the event data.</param>
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
-        ' The provider is detached before the control is disposed.
+        ' The provider is released and detached before the control is disposed.
+        Dim disposable As IDisposable = TryCast(HexEditor.ByteProvider, IDisposable)
+        If disposable IsNot Nothing Then disposable.Dispose()
         HexEditor.ByteProvider = Nothing
         HexEditor.Dispose()
     End Sub
@@ -173,8 +175,11 @@ Public Class frmMainHEX
     Private Sub HexEditor_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles HexEditor.DragDrop
         Dim datao As Object = e.Data.GetData(DataFormats.FileDrop)
         Dim data As String() = CType(datao, String())
-        ' Only a single dropped file is opened; dropping several files does nothing.
-        If data.Length = 1 Then
+        ' Only a single dropped file is opened; dropping several files, or what is no file, does
+        ' nothing. The file open before is released first.
+        If data IsNot Nothing AndAlso data.Length = 1 Then
+            Dim disposable As IDisposable = TryCast(HexEditor.ByteProvider, IDisposable)
+            If disposable IsNot Nothing Then disposable.Dispose()
             Dim bytes As Be.Windows.Forms.IByteProvider
             bytes = New Be.Windows.Forms.DynamicFileByteProvider(data(0))
             HexEditor.ByteProvider = bytes
@@ -187,7 +192,7 @@ Public Class frmMainHEX
     ''' <param name="sender">The source of the event.</param>
     ''' <param name="e">A <see cref="System.Windows.Forms.DragEventArgs"/> that contains the event data.</param>
     Private Sub HexEditor_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles HexEditor.DragEnter
-        ' Every drag is accepted; HexEditor_DragDrop reads the data as a file list.
+        ' Every drag is accepted; HexEditor_DragDrop opens it only when it is a file list.
         e.Effect = DragDropEffects.All
     End Sub
 

@@ -26,9 +26,10 @@ Public Class frmOptions
 
         Try
             AutoSaveCheckBox.Checked = SharedHelpers.IniFile.ReadBoolean("General", "chbAutoSave")
-            ' NumericUpDown throws unless the value lies within 15 to 900; the Catch then skips
-            ' the remaining reads, so those settings keep their designer defaults.
-            AutoSaveIntervalBox.Value = SharedHelpers.IniFile.ReadInteger("General", "nAutoSaveInterval")
+            ' NumericUpDown takes only values from 15 to 900; a missing or other stored value
+            ' leaves the designer default.
+            Dim interval As Integer = SharedHelpers.IniFile.ReadInteger("General", "nAutoSaveInterval")
+            If interval >= AutoSaveIntervalBox.Minimum AndAlso interval <= AutoSaveIntervalBox.Maximum Then AutoSaveIntervalBox.Value = interval
             AutoGuiCheckBox.Checked = SharedHelpers.IniFile.ReadBoolean("General", "chbAutoGUI")
             AutoQbmsCheckBox.Checked = SharedHelpers.IniFile.ReadBoolean("General", "chbAutoQBMS")
             AutoSaveOnCloseCheckBox.Checked = SharedHelpers.IniFile.ReadBoolean("General", "chbAutoSaveClose")

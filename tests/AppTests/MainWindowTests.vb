@@ -207,12 +207,15 @@ Public Class MainWindowTests
         Ui.Run(Sub()
                    Dim main As frmMain = RunTests.OpenWithPaths()
                    Dim listed As String() = Nothing
-                   Using answers As New Answers(Click("OK"), Sub(f)
-                                                                 listed = CType(f, frmSelectHTML)._lvFiles.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
-                                                                 f.Close()
-                                                             End Sub)
+                   Using answers As New Answers(Click("OK"), Click("OK"), Sub(f)
+                                                                              listed = CType(f, frmSelectHTML)._lvFiles.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
+                                                                              f.Close()
+                                                                          End Sub)
                        main.OpenHtmlFileItem.PerformClick()
-                       Assert.Equal({"15660"}, answers.Messages)
+                       main.OutputFolderLabel.Text = Nothing
+                       main.OpenHtmlFileItem.PerformClick()
+                       Assert.Equal({"15660", "15660"}, answers.Messages)
+                       main.OutputFolderLabel.Text = Path.Combine(Work, "out")
                        File.WriteAllText(Path.Combine(Work, "out", "page.html"), "<p>")
                        main.OpenHtmlFileItem.PerformClick()
                    End Using

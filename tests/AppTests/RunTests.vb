@@ -34,6 +34,38 @@ Public Class RunTests
     End Sub
 
     <Fact>
+    Public Sub ConvertWithoutAScriptAsksWhereToSaveItFirst()
+        Ui.Run(Sub()
+                   Dim main As frmMain = OpenWithPaths("12427=")
+                   Using answers As New Answers(Click("OK"))
+                       ' The save dialog's filter is a hidden string, which the stand-in gives as
+                       ' a number; the dialog refuses it, and that shows the dialog was reached.
+                       Dim failure As Exception = Record.Exception(Sub() main.BuildButton.PerformClick())
+                       Assert.IsType(Of ArgumentException)(failure)
+                       Assert.Contains("FileDialog.set_Filter", failure.StackTrace)
+                       Assert.Empty(answers.Messages)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheEndOfARunOffersTheOutputFilesOnTheWindowsThread()
+        Ui.Run(Sub()
+                   Dim main As frmMain = OpenWithPaths("4439=True")
+                   File.WriteAllText(Path.Combine(Work, "out", "page.html"), "<p>")
+                   Dim pickerThread As Integer = 0
+                   Using answers As New Answers(Sub(f)
+                                                    pickerThread = Threading.Thread.CurrentThread.ManagedThreadId
+                                                    f.Close()
+                                                End Sub)
+                       main.MenuItemFive.PerformClick()
+                       Assert.True(WaitFor(Function() answers.Done))
+                   End Using
+                   Assert.Equal(Threading.Thread.CurrentThread.ManagedThreadId, pickerThread)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CustomModeAsksFirstAndRunsOnlyOnYes()
         Ui.Run(Sub()
                    Dim main As frmMain = OpenWithPaths()
@@ -114,9 +146,14 @@ Public Class RunTests
                    Dim main As frmMain = OpenWithPaths()
                    main.QuickListItem.PerformClick()
                    Assert.Equal("15655", main.InputTextBox.Text.Trim())
-                   Using answers As New Answers(Click("OK"))
+                   Using answers As New Answers(Click("OK"), Click("OK"))
                        main.SaveAsProjectItem.PerformClick()
                        Assert.StartsWith("usage:", answers.Messages.Single())
+                       ' A tool that prints more than a pipe holds, on both streams, is read to its end.
+                       File.WriteAllText(Application.StartupPath & "12673", "#!/bin/sh" & vbLf & "if timeout 10 sh -c 'seq 20000; seq 20000 >&2'; then echo finished; fi" & vbLf)
+                       Process.Start("chmod", "+x " & Application.StartupPath & "12673").WaitForExit()
+                       main.SaveAsProjectItem.PerformClick()
+                       Assert.EndsWith("20000" & vbLf & "finished" & vbLf, answers.Messages(1))
                    End Using
                End Sub)
     End Sub

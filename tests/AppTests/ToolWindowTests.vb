@@ -74,6 +74,7 @@ Public Class ToolWindowTests
                    Dim system As String = Application.StartupPath & "/System/"
                    Directory.CreateDirectory(system & "Translations")
                    File.WriteAllText(system & "Config.ini", "")
+                   File.WriteAllText(system & "Translations/Fallback.ini", "")
                    Dim rows As String() = Nothing
                    Try
                        Using answers As New Answers(Sub(f)
@@ -90,6 +91,7 @@ Public Class ToolWindowTests
                    Assert.Equal("Config.ini=OK", rows(0))
                    Assert.Equal("Config_ext.ini=NOT FOUND", rows(1))
                    Assert.Equal("Translations=OK", rows(8))
+                   Assert.Equal("Fallback.ini=OK", rows(9))
                    Assert.Equal("German.ini=NOT FOUND", rows(10))
                End Sub)
     End Sub
@@ -129,20 +131,18 @@ Public Class ToolWindowTests
     End Sub
 
     <Fact>
-    Public Sub TheVersionsAreShownAndTheUpdateCheckCanBeDeclined()
+    Public Sub TheVersionsAreShownAndAFailedUpdateCheckOffersNoUpdate()
         Ui.Run(Sub()
                    Dim main As frmMain = RunTests.OpenWithPaths("14625=1.2.3")
                    Using answers As New Answers(Click("OK"), Click("OK"), Click("OK"), Click("OK"), Click("No"))
                        main.MenuEntry03.PerformClick()
                        main.MenuEntry08.PerformClick()
                        main.MenuEntry12.PerformClick()
-                       Assert.True(WaitFor(Function() main.InputTextBox.Text.EndsWith("14864")))
-                       Assert.Equal("146401.2.3", answers.Messages(0))
-                       Assert.Equal("20230", answers.Messages(1))
-                       Assert.StartsWith("13957", answers.Messages(2))
-                       Assert.Equal({"20230", "14697"}, answers.Messages.Skip(3))
+                       Assert.True(WaitFor(Function() answers.Messages.Count = 4))
+                       Assert.False(WaitFor(Function() answers.Messages.Count > 4, 1500))
+                       Assert.Equal({"146401.2.3", "20230", "13957", "20230"}, answers.Messages)
                    End Using
-                   Assert.Equal("1499614864", main.InputTextBox.Text)
+                   Assert.Equal("14996", main.InputTextBox.Text)
                End Sub)
     End Sub
 
@@ -203,6 +203,8 @@ Public Class ToolWindowTests
                    File.WriteAllBytes(dropped, {1, 2, 3})
                    Dim data As New DataObject(DataFormats.FileDrop, New String() {dropped})
                    GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(hex.HexEditor, {New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.All)})
+                   Assert.Equal(3, hex.HexEditor.ByteProvider.Length)
+                   GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(hex.HexEditor, {New DragEventArgs(New DataObject(DataFormats.Text, "words"), 0, 0, 0, DragDropEffects.All, DragDropEffects.All)})
                    Assert.Equal(3, hex.HexEditor.ByteProvider.Length)
                End Sub)
     End Sub
