@@ -97,7 +97,7 @@ Public Class ToolWindowTests
     End Sub
 
     <Fact>
-    Public Sub TheAboutBoxShowsTheSettingsName()
+    Public Sub TheAboutBoxShowsTheTextThatEndsTheTitle()
         Ui.Run(Sub()
                    Dim main As frmMain = RunTests.OpenWithPaths()
                    Dim version As String = Nothing
@@ -108,6 +108,7 @@ Public Class ToolWindowTests
                        main.MenuItemTwelve.PerformClick()
                    End Using
                    Assert.Equal("20267", version)
+                   Assert.EndsWith(version, main.Text)
                End Sub)
     End Sub
 
