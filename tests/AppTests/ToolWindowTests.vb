@@ -202,10 +202,10 @@ Public Class ToolWindowTests
                    Assert.False(hex.HexEditor.GroupSeparatorVisible)
                    Dim dropped As String = Path.Combine(Work, "dropped.bin")
                    File.WriteAllBytes(dropped, {1, 2, 3})
-                   Dim data As New DataObject(DataFormats.FileDrop, New String() {dropped})
-                   GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(hex.HexEditor, {New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.All)})
+                   Dim drop As Action(Of DataObject) = Sub(data) GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(hex.HexEditor, {New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.All)})
+                   drop(New DataObject(DataFormats.FileDrop, New String() {dropped}))
                    Assert.Equal(3, hex.HexEditor.ByteProvider.Length)
-                   GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(hex.HexEditor, {New DragEventArgs(New DataObject(DataFormats.Text, "words"), 0, 0, 0, DragDropEffects.All, DragDropEffects.All)})
+                   drop(New DataObject(DataFormats.Text, "words"))
                    Assert.Equal(3, hex.HexEditor.ByteProvider.Length)
                End Sub)
     End Sub
