@@ -51,7 +51,7 @@ Module SharedHelpers
         Return String.Join(Nothing, System.Text.RegularExpressions.Regex.Split(input, ResourceStrings.ReadEncodedString(20148)))
     End Function
 
-    Public Function FetchPageTitle()
+    Public Function FetchLatestVersion()
         Try
             Dim pageHtml As String = DownloadText(ResourceStrings.ReadEncodedString(1194))
             ' The slice starts 15 characters after where the last occurrence of the marker begins.
@@ -68,11 +68,11 @@ Module SharedHelpers
     End Function
 
     Public IniFile As New Quick_BSM_Editor_GUI.clsInI.IniReader(Application.StartupPath & ResourceStrings.ReadEncodedString(20284))
-    Public CachedPageText As String
-    Public ServerUrl As String = Nothing
-    Public ReportPath As String = Nothing
+    Public ProjectFilePath As String
+    Public SelectedScriptPath As String = Nothing
+    Public InputFilePath As String = Nothing
 
-    Public Function ReadIniValue() As String
+    Public Function ReadKeywords() As String
         Dim value As String = IniFile.ReadString(ResourceStrings.ReadEncodedString(17270), ResourceStrings.ReadEncodedString(17283))
         Return value
     End Function
@@ -113,9 +113,9 @@ Module SharedHelpers
         canvas.Dispose() : baseBrush.Dispose() : glowBrush.Dispose() : glowPath.Dispose() : outline.Dispose()
     End Sub
 
-    Public IniFileName As String = ResourceStrings.ReadEncodedString(20267)
+    Public VersionText As String = ResourceStrings.ReadEncodedString(20267)
 
-    Public IsInitialized As Boolean = False
+    Public ScriptSaved As Boolean = False
 
     Function ApplyTooltipsAndGetHtml(ByVal html As String, ByVal tagName As String) As String
         Dim document As New mshtml.HTMLDocument

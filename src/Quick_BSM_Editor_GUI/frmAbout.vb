@@ -17,7 +17,7 @@ Public Class frmAbout
 
     Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Overwrites the designer's VersionLabel text every time the form loads.
-        VersionLabel.Text = Helpers.SharedHelpers.IniFileName
+        VersionLabel.Text = Helpers.SharedHelpers.VersionText
 
     End Sub
 End Class

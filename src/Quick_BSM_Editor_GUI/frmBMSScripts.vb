@@ -6,7 +6,7 @@ Public Class frmBmsScripts
     Private Sub frmBmsScripts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Reset here so the flag stays False unless a script is saved; closing the dialog any
         ' other way leaves it False.
-        SharedHelpers.IsInitialized = False
+        SharedHelpers.ScriptSaved = False
         Dim xpath As String = SharedHelpers.DownloadText(ResourceStrings.ReadEncodedString(1194))
         Dim str As String = SharedHelpers.ApplyTooltipsAndGetHtml(xpath, ResourceStrings.ReadEncodedString(1277))
 
@@ -42,12 +42,12 @@ Public Class frmBmsScripts
                 End If
                 Dim xpath As String = SharedHelpers.DownloadText(ScriptList.SelectedItems(0).SubItems(1).Text)
                 ' The regex strips characters from the label before it becomes the file name; the
-                ' saved path is kept in ServerUrl.
-                SharedHelpers.ServerUrl = Application.StartupPath & ResourceStrings.ReadEncodedString(1437) & System.Text.RegularExpressions.Regex.Replace(ScriptList.SelectedItems(0).Text, ResourceStrings.ReadEncodedString(1456), "") & ResourceStrings.ReadEncodedString(1487)
-                System.IO.File.WriteAllText(SharedHelpers.ServerUrl, xpath)
+                ' saved path is kept in SelectedScriptPath.
+                SharedHelpers.SelectedScriptPath = Application.StartupPath & ResourceStrings.ReadEncodedString(1437) & System.Text.RegularExpressions.Regex.Replace(ScriptList.SelectedItems(0).Text, ResourceStrings.ReadEncodedString(1456), "") & ResourceStrings.ReadEncodedString(1487)
+                System.IO.File.WriteAllText(SharedHelpers.SelectedScriptPath, xpath)
                 ' Reached only after the write succeeds; any exception skips this and keeps the
                 ' dialog open.
-                SharedHelpers.IsInitialized = True
+                SharedHelpers.ScriptSaved = True
                 Me.Close()
             Else
                 Dim dialog As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(1496), MsgBoxStyle.Exclamation)

@@ -3,21 +3,21 @@ Imports Helpers
 
 Namespace Quick_BSM_Editor_GUI
 ''' <summary>
-''' Sets the file at SharedHelpers.ReportPath to the size entered: a larger size pads it with
+''' Sets the file at SharedHelpers.InputFilePath to the size entered: a larger size pads it with
 ''' zero bytes, a smaller one cuts its end off.
 ''' </summary>
 Public Class frmLocationPusher
 
     Private Sub frmLocationPusher_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
         If Not Visible Then Return
-        FileLabel.Text = SharedHelpers.ReportPath
-        NewSizeBox.Value = New FileInfo(SharedHelpers.ReportPath).Length
+        FileLabel.Text = SharedHelpers.InputFilePath
+        NewSizeBox.Value = New FileInfo(SharedHelpers.InputFilePath).Length
         ShowSize()
     End Sub
 
     Private Sub SetSizeButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SetSizeButton.Click
         Try
-            Using stream As New FileStream(SharedHelpers.ReportPath, FileMode.Open, FileAccess.Write)
+            Using stream As New FileStream(SharedHelpers.InputFilePath, FileMode.Open, FileAccess.Write)
                 stream.SetLength(CLng(SharedHelpers.TypedValue(NewSizeBox)))
             End Using
             ShowSize()
@@ -27,7 +27,7 @@ Public Class frmLocationPusher
     End Sub
 
     Private Sub ShowSize()
-        SizeLabel.Text = "Size: " & New FileInfo(SharedHelpers.ReportPath).Length & " bytes"
+        SizeLabel.Text = "Size: " & New FileInfo(SharedHelpers.InputFilePath).Length & " bytes"
     End Sub
 End Class
 End Namespace

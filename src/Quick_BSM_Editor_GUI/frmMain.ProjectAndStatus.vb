@@ -117,7 +117,7 @@ Partial Public Class frmMain
 
     Private Sub ConfirmAndReset(ByVal sender As Object, ByVal e As EventArgs) Handles MenuEntry16.Click
         If MessageBox.Show(ResourceStrings.ReadEncodedString(15777), ResourceStrings.ReadEncodedString(15941), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-            ' Clears the project state that LoadIniFile fills in. CachedPageText is cleared too,
+            ' Clears the project state that LoadIniFile fills in. ProjectFilePath is cleared too,
             ' so the reset leaves no stored project path.
             OutputFolderLabel.Text = Nothing
             _bsmFilePath = Nothing
@@ -125,7 +125,7 @@ Partial Public Class frmMain
             CodeEditor.Clear()
             BsmFileLabel.Text = Nothing
             BsmPathLabel.Text = Nothing
-            SharedHelpers.CachedPageText = Nothing
+            SharedHelpers.ProjectFilePath = Nothing
         End If
     End Sub
 
@@ -141,7 +141,7 @@ Partial Public Class frmMain
 
         If fd.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' The path is stored before loading, so it is set even if loading shows an error.
-            SharedHelpers.CachedPageText = fd.FileName
+            SharedHelpers.ProjectFilePath = fd.FileName
             LoadIniFile(fd.FileName)
             Text = _baseTitle & ResourceStrings.ReadEncodedString(16038) & Path.GetFileName(fd.FileName)
         End If

@@ -48,8 +48,8 @@ Partial Public Class frmMain
         ' touches a control.
         Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
 
-        ' Appends IniFileName to the window title. A loaded project's file name follows it.
-        Text += SharedHelpers.IniFileName
+        ' Appends VersionText to the window title. A loaded project's file name follows it.
+        Text += SharedHelpers.VersionText
         _baseTitle = Text
 
         BsmFileLabel.Text = SharedHelpers.IniFile.ReadString(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12477))

@@ -322,13 +322,13 @@ Partial Public Class frmMain
 
         ' Runs after the modal dialog closes. Setting _bsmFilePath lets the next run skip the save
         ' dialog and take the second thread path.
-        If SharedHelpers.IsInitialized = True Then
-            BsmPathLabel.Text = SharedHelpers.ServerUrl
-            CodeEditor.Text = IO.File.ReadAllText(SharedHelpers.ServerUrl)
-            _bsmFilePath = SharedHelpers.ServerUrl
+        If SharedHelpers.ScriptSaved = True Then
+            BsmPathLabel.Text = SharedHelpers.SelectedScriptPath
+            CodeEditor.Text = IO.File.ReadAllText(SharedHelpers.SelectedScriptPath)
+            _bsmFilePath = SharedHelpers.SelectedScriptPath
             BsmPathLabel.ForeColor = System.Drawing.Color.Green
 
-            Dim writeboolFileChick As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12427), SharedHelpers.ServerUrl)
+            Dim writeboolFileChick As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12427), SharedHelpers.SelectedScriptPath)
         End If
 
     End Sub

@@ -10,7 +10,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Private Sub ShowAbout(sender As Object, e As EventArgs) Handles MenuEntry08.Click
-        Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(13957) & SharedHelpers.FetchPageTitle(), MsgBoxStyle.Information)
+        Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(13957) & SharedHelpers.FetchLatestVersion(), MsgBoxStyle.Information)
     End Sub
 
     Private Sub RunExternalTool(sender As Object, e As EventArgs) Handles SaveAsProjectItem.Click
@@ -36,7 +36,7 @@ Partial Public Class frmMain
 
     Private Sub OpenSelectedFile(sender As Object, e As EventArgs) Handles MenuEntry01.Click
         If File.Exists(BsmFileLabel.Text) Then
-            SharedHelpers.ReportPath = BsmFileLabel.Text
+            SharedHelpers.InputFilePath = BsmFileLabel.Text
             Dim res As DialogResult = frmScriptRunning.ShowDialog()
         Else
             Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(14026), MsgBoxStyle.Exclamation)
@@ -45,7 +45,7 @@ Partial Public Class frmMain
 
     Private Sub OpenSelectedFileInViewer(sender As Object, e As EventArgs) Handles MenuEntry04.Click
         If File.Exists(BsmFileLabel.Text) Then
-            SharedHelpers.ReportPath = BsmFileLabel.Text
+            SharedHelpers.InputFilePath = BsmFileLabel.Text
             Dim res As DialogResult = frmLocationPusher.ShowDialog()
         Else
             MsgBox(ResourceStrings.ReadEncodedString(14026), MsgBoxStyle.Exclamation)
@@ -113,7 +113,7 @@ Partial Public Class frmMain
 
     Private Sub OpenSelectedFileInEditor(sender As Object, e As EventArgs) Handles MenuEntry07.Click
         If File.Exists(BsmFileLabel.Text) Then
-            SharedHelpers.ReportPath = BsmFileLabel.Text
+            SharedHelpers.InputFilePath = BsmFileLabel.Text
             Dim res As DialogResult = frmScriptEditor.ShowDialog()
         Else
             Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(14026), MsgBoxStyle.Exclamation)
@@ -133,8 +133,8 @@ Partial Public Class frmMain
         e.ChangedRange.SetStyle(_bracketStyle, ResourceStrings.ReadEncodedString(14268))
         e.ChangedRange.SetStyle(_grayStyle, ResourceStrings.ReadEncodedString(14379), RegexOptions.Multiline)
         e.ChangedRange.SetStyle(_boldUnderlineStyle, ResourceStrings.ReadEncodedString(14430))
-        e.ChangedRange.SetStyle(_blueStyle, SharedHelpers.ReadIniValue())
-        e.ChangedRange.SetStyle(_blueStyle, SharedHelpers.ReadIniValue().ToUpper())
+        e.ChangedRange.SetStyle(_blueStyle, SharedHelpers.ReadKeywords())
+        e.ChangedRange.SetStyle(_blueStyle, SharedHelpers.ReadKeywords().ToUpper())
         e.ChangedRange.ClearFoldingMarkers()
         e.ChangedRange.SetFoldingMarkers(ResourceStrings.ReadEncodedString(14531), ResourceStrings.ReadEncodedString(14534))
         e.ChangedRange.SetFoldingMarkers(ResourceStrings.ReadEncodedString(14537), ResourceStrings.ReadEncodedString(14548))
@@ -157,7 +157,7 @@ Partial Public Class frmMain
 
     Private Sub CheckForUpdates()
         Dim CheckVer As String = SharedHelpers.IniFile.ReadString(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(14625))
-        Dim LatestVer As String = CStr(SharedHelpers.FetchPageTitle())
+        Dim LatestVer As String = CStr(SharedHelpers.FetchLatestVersion())
         ' With no latest version known (the download failed and said so), nothing is offered.
         If LatestVer = Nothing Then Return
         If Not CheckVer.Trim = LatestVer.Trim Then
@@ -207,7 +207,7 @@ Partial Public Class frmMain
             SharedHelpers.WaitMilliseconds(250)
             Directory.CreateDirectory(Application.StartupPath & ResourceStrings.ReadEncodedString(15508))
             Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15519)))
-            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(14625), SharedHelpers.FetchPageTitle())
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(14625), SharedHelpers.FetchLatestVersion())
             Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15583)))
             Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(15622), MsgBoxStyle.Information)
         Catch ex As Exception

@@ -160,7 +160,7 @@ Partial Public Class frmMain
         ' characters long. Typing "ge" can show matches, but "g" alone does not.
         _autocompleteMenu.MinFragmentLength = 2
         Dim items As New List(Of String)
-        Dim words As String = Helpers.SharedHelpers.ReadIniValue()
+        Dim words As String = Helpers.SharedHelpers.ReadKeywords()
         ' Words are separated by "|". Split keeps empty pieces and duplicates, so an empty string
         ' gives one blank item, and doubled or trailing separators add blank items. For example,
         ' "a|b||c" gives four items: a, b, an empty one, and c.

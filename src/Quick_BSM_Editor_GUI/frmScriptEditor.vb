@@ -3,19 +3,19 @@ Imports Helpers
 
 Namespace Quick_BSM_Editor_GUI
 ''' <summary>
-''' Writes the bytes of the file at SharedHelpers.ReportPath from the offset entered, as many as
+''' Writes the bytes of the file at SharedHelpers.InputFilePath from the offset entered, as many as
 ''' the length entered or up to the end of the file, to a new file the user names.
 ''' </summary>
 Public Class frmScriptEditor
 
     Private Sub frmScriptEditor_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
         If Not Visible Then Return
-        FileLabel.Text = SharedHelpers.ReportPath
-        ResultLabel.Text = "Size: " & New FileInfo(SharedHelpers.ReportPath).Length & " bytes"
+        FileLabel.Text = SharedHelpers.InputFilePath
+        ResultLabel.Text = "Size: " & New FileInfo(SharedHelpers.InputFilePath).Length & " bytes"
     End Sub
 
     Private Sub CutButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CutButton.Click
-        Dim source As Byte() = File.ReadAllBytes(SharedHelpers.ReportPath)
+        Dim source As Byte() = File.ReadAllBytes(SharedHelpers.InputFilePath)
         Dim offset As Long = CLng(SharedHelpers.TypedValue(OffsetBox))
         If offset >= source.Length Then
             ResultLabel.Text = "The offset lies past the end of the file (" & source.Length & " bytes)."
