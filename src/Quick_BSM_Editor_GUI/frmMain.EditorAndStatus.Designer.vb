@@ -3,8 +3,8 @@ Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents MenuEntry01 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ActionButtonOne As System.Windows.Forms.Button
-    Friend WithEvents InputTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents StopButton As System.Windows.Forms.Button
+    Friend WithEvents OutputTextBox As System.Windows.Forms.TextBox
     Friend WithEvents SeparatorOne As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents MenuEntry02 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OptionsGroup As System.Windows.Forms.GroupBox
@@ -35,10 +35,10 @@ Partial Class frmMain
     Friend WithEvents MenuEntry11 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SeparatorTwo2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents MenuEntry12 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ActionButtonTwo As System.Windows.Forms.Button
+    Friend WithEvents SidebarButton As System.Windows.Forms.Button
     Friend WithEvents StatusBar As System.Windows.Forms.StatusStrip
     Friend WithEvents StatusLabelOne As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents BackupTimer As System.Windows.Forms.Timer
+    Friend WithEvents StatusTimer As System.Windows.Forms.Timer
     Friend WithEvents StatusLabel As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents SeparatorThree2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents MenuEntry13 As System.Windows.Forms.ToolStripMenuItem

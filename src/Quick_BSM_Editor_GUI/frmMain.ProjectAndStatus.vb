@@ -10,8 +10,8 @@ Partial Public Class frmMain
     ''' Runs on every timer tick, so the line always reflects the current fields. Empty text boxes
     ''' add nothing because GetPrefixedText returns "" for them.
     ''' </summary>
-    Private Sub UpdateStatusText(ByVal sender As Object, ByVal e As EventArgs) Handles BackupTimer.Tick
-        StatusLabel.Text = GetPrefixedText(Co1TextBox) & GetPrefixedText(Co2TextBox) & GetPrefixedText(Co3TextBox) & GetPrefixedText(Co4TextBox) & GetPrefixedText(Co5TextBox) & GetOptionIValue() & GetOptionGValue() & GetOptionBValue() & GetOptionAValue() & GetArgumentValue() & GetOptionDValue() & GetOptionCValue() & GetOptionEValue() & GetOptionFValue() & GetOptionHValue() & ResourceStrings.ReadEncodedString(13152) & _bsmFilePath & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13155) & ResourceStrings.ReadEncodedString(13152) & BsmFileLabel.Text & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13158) & OutputFolderLabel.Text & ResourceStrings.ReadEncodedString(13152)
+    Private Sub UpdateStatusText(ByVal sender As Object, ByVal e As EventArgs) Handles StatusTimer.Tick
+        StatusLabel.Text = GetPrefixedText(Co1TextBox) & GetPrefixedText(Co2TextBox) & GetPrefixedText(Co3TextBox) & GetPrefixedText(Co4TextBox) & GetPrefixedText(Co5TextBox) & GetOptionIValue() & GetOptionGValue() & GetOptionBValue() & GetOptionAValue() & GetArgumentValue() & GetOptionDValue() & GetOptionCValue() & GetOptionEValue() & GetOptionFValue() & GetOptionHValue() & ResourceStrings.ReadEncodedString(13152) & _bsmFilePath & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13155) & ResourceStrings.ReadEncodedString(13152) & InputFileLabel.Text & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13158) & OutputFolderLabel.Text & ResourceStrings.ReadEncodedString(13152)
     End Sub
 
     Private Sub OpenOutputFolder(ByVal sender As Object, ByVal e As EventArgs) Handles MenuEntry13.Click
@@ -21,7 +21,7 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Runs the helper with no window and copies everything it prints into InputTextBox.
+    ''' Runs the helper with no window and copies everything it prints into OutputTextBox.
     ''' </summary>
     Private Sub RunProcessAndCapture(ByVal sender As Object, ByVal e As EventArgs) Handles QuickListItem.Click
         Dim myProcess As New Process
@@ -49,7 +49,7 @@ Partial Public Class frmMain
         End Using
         myProcess.Dispose()
 
-        InputTextBox.Text = myString.ToString
+        OutputTextBox.Text = myString.ToString
 
     End Sub
 
@@ -57,13 +57,13 @@ Partial Public Class frmMain
     ''' Saves on every keystroke. LoadIniFile sets this text too, so loading a project also fires
     ''' this handler.
     ''' </summary>
-    Private Sub LogTitleChange(ByVal sender As Object, ByVal e As EventArgs) Handles Co1TextBox.TextChanged
+    Private Sub OnCo1TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Co1TextBox.TextChanged
         ' The key matches the one LoadIniFile reads into Co1TextBox. Keep the pairs of keys and
         ' boxes in step in both places.
         Dim TBVS = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12540), Co1TextBox.Text)
     End Sub
 
-    Private Sub LogHeaderChange(ByVal sender As Object, ByVal e As EventArgs) Handles Co2TextBox.TextChanged
+    Private Sub OnCo2TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Co2TextBox.TextChanged
         SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12555), Co2TextBox.Text)
     End Sub
 
@@ -79,15 +79,15 @@ Partial Public Class frmMain
         End If
     End Function
 
-    Private Sub LogSubtitleChange(ByVal sender As Object, ByVal e As EventArgs) Handles Co3TextBox.TextChanged
+    Private Sub OnCo3TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Co3TextBox.TextChanged
         Dim TwV = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12570), Co3TextBox.Text)
     End Sub
 
-    Private Sub LogVersionChange(ByVal sender As Object, ByVal e As EventArgs) Handles Co4TextBox.TextChanged
+    Private Sub OnCo4TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Co4TextBox.TextChanged
         Dim vawf = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12585), Co4TextBox.Text)
     End Sub
 
-    Private Sub LogFooterChange(ByVal sender As Object, ByVal e As EventArgs) Handles Co5TextBox.TextChanged
+    Private Sub OnCo5TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Co5TextBox.TextChanged
         Dim TAFaf = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12600), Co5TextBox.Text)
     End Sub
 
@@ -123,7 +123,7 @@ Partial Public Class frmMain
             _bsmFilePath = Nothing
             _previousTitle = Nothing
             CodeEditor.Clear()
-            BsmFileLabel.Text = Nothing
+            InputFileLabel.Text = Nothing
             BsmPathLabel.Text = Nothing
             SharedHelpers.ProjectFilePath = Nothing
         End If
@@ -154,15 +154,15 @@ Partial Public Class frmMain
 
         Dim TBVSInI As New IniReader(aTxtPath)
 
-        BsmFileLabel.Text = TBVSInI.ReadString(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(12477))
+        InputFileLabel.Text = TBVSInI.ReadString(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(12477))
 
         ' Keeps the label text from before the load.
         _previousTitle = LabelThree.Text
 
-        If File.Exists(BsmFileLabel.Text) Then
-            BsmFileLabel.ForeColor = Color.Green
+        If File.Exists(InputFileLabel.Text) Then
+            InputFileLabel.ForeColor = Color.Green
         Else
-            BsmFileLabel.ForeColor = Color.Red
+            InputFileLabel.ForeColor = Color.Red
         End If
 
         _bsmFilePath = TBVSInI.ReadString(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(12427))
@@ -191,11 +191,11 @@ Partial Public Class frmMain
         ' If any read fails, the controls after it keep their old values and one error box shows
         ' the message.
         Try
-            CheckBoxTwo.Checked = TBVSInI.ReadBoolean(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(5052))
-            CheckBoxOne.Checked = TBVSInI.ReadBoolean(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(5008))
+            OptionACheckBox.Checked = TBVSInI.ReadBoolean(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(5052))
+            OptionBCheckBox.Checked = TBVSInI.ReadBoolean(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(5008))
             ArgumentCheck.Checked = TBVSInI.ReadBoolean(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(5106))
             ArgumentTextBox.Text = TBVSInI.ReadString(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(12523))
-            CheckBoxFive.Checked = TBVSInI.ReadBoolean(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(4931))
+            OptionCCheckBox.Checked = TBVSInI.ReadBoolean(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(4931))
             AutoLoadCheckBox.Checked = TBVSInI.ReadBoolean(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(4863))
             BackupCheckBox.Checked = TBVSInI.ReadBoolean(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(4755))
             OptionCheckOne.Checked = TBVSInI.ReadBoolean(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(4669))
@@ -248,7 +248,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub RunToolOnShown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
-        If SharedHelpers.IniFile.ReadBoolean("General", "chbAutoQBMS") Then RunExternalTool(sender, e)
+        If SharedHelpers.IniFile.ReadBoolean("General", "chbAutoQBMS") Then RunToolWithoutArguments(sender, e)
     End Sub
 End Class
 End Namespace

@@ -31,19 +31,19 @@ Partial Public Class frmMain
 
     Private Sub LoadSettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        BackupTimer.Start()
+        StatusTimer.Start()
 
-        If Not GroupBoxTwo.Visible = True Then
+        If Not SidebarGroupBox.Visible = True Then
 
             ' With the side panel hidden, these controls widen to the form width less a 60 pixel
             ' margin. For example, an 800 pixel form gives 740.
             MainGroupBox.Size = New Point(Me.Size.Width - 60, Me.MainGroupBox.Size.Height)
             CodeEditor.Size = New Point(Me.Size.Width - 60, CodeEditor.Height)
-            InputTextBox.Size = New Point(Me.Size.Width - 60, InputTextBox.Height)
+            OutputTextBox.Size = New Point(Me.Size.Width - 60, OutputTextBox.Height)
 
         End If
 
-        ' The build runs on threads started in SaveScript, which hand their work on the controls
+        ' The build runs on threads started in OnConvertClick, which hand their work on the controls
         ' to the UI thread. With this set to False, WinForms no longer checks which thread
         ' touches a control.
         Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
@@ -52,14 +52,14 @@ Partial Public Class frmMain
         Text += SharedHelpers.VersionText
         _baseTitle = Text
 
-        BsmFileLabel.Text = SharedHelpers.IniFile.ReadString(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12477))
+        InputFileLabel.Text = SharedHelpers.IniFile.ReadString(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12477))
         _previousTitle = LabelThree.Text
 
         ' Green means the stored path exists at load, and red means it does not.
-        If File.Exists(BsmFileLabel.Text) Then
-            BsmFileLabel.ForeColor = Color.Green
+        If File.Exists(InputFileLabel.Text) Then
+            InputFileLabel.ForeColor = Color.Green
         Else
-            BsmFileLabel.ForeColor = Color.Red
+            InputFileLabel.ForeColor = Color.Red
         End If
 
         _bsmFilePath = SharedHelpers.IniFile.ReadString(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12427))
@@ -85,11 +85,11 @@ Partial Public Class frmMain
         ' Any failed read stops the remaining reads. Options already set keep their values, and
         ' the rest keep their designer defaults.
         Try
-            CheckBoxTwo.Checked = SharedHelpers.IniFile.ReadBoolean(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5052))
-            CheckBoxOne.Checked = SharedHelpers.IniFile.ReadBoolean(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5008))
+            OptionACheckBox.Checked = SharedHelpers.IniFile.ReadBoolean(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5052))
+            OptionBCheckBox.Checked = SharedHelpers.IniFile.ReadBoolean(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5008))
             ArgumentCheck.Checked = SharedHelpers.IniFile.ReadBoolean(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5106))
             ArgumentTextBox.Text = SharedHelpers.IniFile.ReadString(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12523))
-            CheckBoxFive.Checked = SharedHelpers.IniFile.ReadBoolean(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4931))
+            OptionCCheckBox.Checked = SharedHelpers.IniFile.ReadBoolean(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4931))
             AutoLoadCheckBox.Checked = SharedHelpers.IniFile.ReadBoolean(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4863))
             BackupCheckBox.Checked = SharedHelpers.IniFile.ReadBoolean(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4755))
             OptionCheckOne.Checked = SharedHelpers.IniFile.ReadBoolean(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4669))
@@ -119,11 +119,11 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Writes an empty value under the key read at load, so the next start also shows no path.
     ''' </summary>
-    Private Sub ResetBsmPath(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemEleven.Click
+    Private Sub ForgetInputFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemEleven.Click
 
         _previousTitle = Nothing
-        BsmFileLabel.Text = Nothing
-        BsmFileLabel.ForeColor = Color.Red
+        InputFileLabel.Text = Nothing
+        InputFileLabel.ForeColor = Color.Red
         SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12477), "")
 
 
@@ -145,34 +145,34 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ShowRunDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemThirteen.Click
+    Private Sub ShowHexEditor(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemThirteen.Click
 
         frmMainHEX.Show()
 
-        ' An empty label counts as Nothing, so after ResetBsmPath the run window opens without a
-        ' script.
-        If Not BsmFileLabel.Text = Nothing Then
+        ' An empty label counts as Nothing, so after ForgetInputFile the hex editor opens without a
+        ' file.
+        If Not InputFileLabel.Text = Nothing Then
 
-            frmMainHEX.OpenRun(BsmFileLabel.Text)
+            frmMainHEX.OpenRun(InputFileLabel.Text)
 
         End If
 
     End Sub
 
-    Private Sub OpenHelp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemFive.Click
+    Private Sub RunToolHelp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemFive.Click
 
         RunBuildCommand(SharedHelpers.BuildAction.Help)
 
     End Sub
 
-    Private Sub SaveScript(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuildButton.Click
+    Private Sub OnConvertClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuildButton.Click
 
-        InputTextBox.Clear()
+        OutputTextBox.Clear()
 
         ' The input file and the output folder must exist before a build starts, and so must the
         ' loaded script path when there is one. BsmPathLabel is only filled at load when its file
         ' exists. With no script path, the save dialog below asks for one.
-        If File.Exists(BsmFileLabel.Text) AndAlso (_bsmFilePath = Nothing OrElse File.Exists(BsmPathLabel.Text)) AndAlso Directory.Exists(OutputFolderLabel.Text) Then
+        If File.Exists(InputFileLabel.Text) AndAlso (_bsmFilePath = Nothing OrElse File.Exists(BsmPathLabel.Text)) AndAlso Directory.Exists(OutputFolderLabel.Text) Then
 
             ' Without a loaded script path, the editor text is first saved to a file the user
             ' picks. That file is stored under the same key read into _bsmFilePath at load, so it
@@ -192,7 +192,7 @@ Partial Public Class frmMain
 
                     ' Editing is locked before the thread starts, so the script cannot change
                     ' while the build reads it. EnableEditing undoes this and also enables
-                    ' CheckBoxSix, which this method does not touch.
+                    ' DebugWindowCheckBox, which this method does not touch.
                     DisableEditing()
                     _saveThread = New System.Threading.Thread(AddressOf BuildSavedScript)
                     _saveThread.Start()
@@ -317,7 +317,7 @@ Partial Public Class frmMain
     Private Function GetOptionCValue() As Object
 
         Try
-            If CheckBoxFive.Checked Then
+            If OptionCCheckBox.Checked Then
                 Return ResourceStrings.ReadEncodedString(13109)
             End If
             Return ""
@@ -330,7 +330,7 @@ Partial Public Class frmMain
     Private Function GetOptionBValue() As Object
 
         Try
-            If CheckBoxOne.Checked Then
+            If OptionBCheckBox.Checked Then
                 Return ResourceStrings.ReadEncodedString(13118)
             End If
             Return ""
@@ -343,7 +343,7 @@ Partial Public Class frmMain
     Private Function GetOptionAValue() As Object
 
         Try
-            If CheckBoxTwo.Checked Then
+            If OptionACheckBox.Checked Then
                 Return ResourceStrings.ReadEncodedString(13127)
             End If
             Return ""
@@ -371,21 +371,21 @@ Partial Public Class frmMain
     Private Sub DisableEditing()
 
         CodeEditor.Enabled = False
-        ButtonFour.Enabled = False
+        OpenFileButton.Enabled = False
         BuildButton.Enabled = False
-        ButtonOne.Enabled = False
-        ActionButtonOne.Visible = True
+        CustomModeButton.Enabled = False
+        StopButton.Visible = True
 
     End Sub
 
     Private Sub EnableEditing()
 
         CodeEditor.Enabled = True
-        CheckBoxSix.Enabled = True
-        ButtonFour.Enabled = True
+        DebugWindowCheckBox.Enabled = True
+        OpenFileButton.Enabled = True
         BuildButton.Enabled = True
-        ButtonOne.Enabled = True
-        ActionButtonOne.Visible = False
+        CustomModeButton.Enabled = True
+        StopButton.Visible = False
 
     End Sub
 

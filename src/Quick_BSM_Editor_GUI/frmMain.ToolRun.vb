@@ -13,9 +13,9 @@ Partial Public Class frmMain
     Private Sub RunBuildCommand(action As SharedHelpers.BuildAction)
         Dim infoCommand As String
         If action = SharedHelpers.BuildAction.Compile Then
-            infoCommand = CStr(GetPrefixedText(Co1TextBox) & GetPrefixedText(Co2TextBox) & GetPrefixedText(Co3TextBox) & GetPrefixedText(Co4TextBox) & GetPrefixedText(Co5TextBox) & GetOptionIValue() & GetOptionGValue() & GetOptionBValue() & GetOptionAValue() & GetArgumentValue() & GetOptionDValue() & GetOptionCValue() & GetOptionEValue() & GetOptionFValue() & GetOptionHValue() & ResourceStrings.ReadEncodedString(13152) & _bsmFilePath & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13155) & ResourceStrings.ReadEncodedString(13152) & BsmFileLabel.Text & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13158) & OutputFolderLabel.Text & ResourceStrings.ReadEncodedString(13152))
+            infoCommand = CStr(GetPrefixedText(Co1TextBox) & GetPrefixedText(Co2TextBox) & GetPrefixedText(Co3TextBox) & GetPrefixedText(Co4TextBox) & GetPrefixedText(Co5TextBox) & GetOptionIValue() & GetOptionGValue() & GetOptionBValue() & GetOptionAValue() & GetArgumentValue() & GetOptionDValue() & GetOptionCValue() & GetOptionEValue() & GetOptionFValue() & GetOptionHValue() & ResourceStrings.ReadEncodedString(13152) & _bsmFilePath & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13155) & ResourceStrings.ReadEncodedString(13152) & InputFileLabel.Text & ResourceStrings.ReadEncodedString(13152) & ResourceStrings.ReadEncodedString(13158) & OutputFolderLabel.Text & ResourceStrings.ReadEncodedString(13152))
         ElseIf action = SharedHelpers.BuildAction.Analyze Then
-            infoCommand = (ResourceStrings.ReadEncodedString(13163) & _bsmFilePath & ResourceStrings.ReadEncodedString(13178) & BsmFileLabel.Text & ResourceStrings.ReadEncodedString(13178) & OutputFolderLabel.Text & ResourceStrings.ReadEncodedString(13152))
+            infoCommand = (ResourceStrings.ReadEncodedString(13163) & _bsmFilePath & ResourceStrings.ReadEncodedString(13178) & InputFileLabel.Text & ResourceStrings.ReadEncodedString(13178) & OutputFolderLabel.Text & ResourceStrings.ReadEncodedString(13152))
         ElseIf action = SharedHelpers.BuildAction.Help Then
             infoCommand = ResourceStrings.ReadEncodedString(13185)
         End If
@@ -29,23 +29,23 @@ Partial Public Class frmMain
         myProcess.StartInfo.CreateNoWindow = True
         ' Output lines are raised on a background thread, so the handler passes them to
         ' WriteOutputLine, which moves them to the UI thread.
-        AddHandler myProcess.OutputDataReceived, AddressOf HelloMum
+        AddHandler myProcess.OutputDataReceived, AddressOf OnToolOutputLine
         Dim ret As Boolean = myProcess.Start()
         ' Reading starts only after Start. Each line, and a final Nothing when the stream closes,
-        ' arrives through HelloMum.
+        ' arrives through OnToolOutputLine.
         myProcess.BeginOutputReadLine()
     End Sub
 
     ''' <summary>
     ''' Called once per output line, and once more with Nothing when the tool's output ends.
     ''' </summary>
-    Public Sub HelloMum(sender As Object, e As DataReceivedEventArgs)
+    Public Sub OnToolOutputLine(sender As Object, e As DataReceivedEventArgs)
         If e.Data Is Nothing Then
             ' The output has ended, but the tool may not have exited yet. A wait with no time
             ' limit would also wait for this very output to end, so it is given one.
             Dim tool As Process = DirectCast(sender, Process)
             tool.WaitForExit(Integer.MaxValue)
-            RemoveHandler tool.OutputDataReceived, AddressOf HelloMum
+            RemoveHandler tool.OutputDataReceived, AddressOf OnToolOutputLine
             tool.Dispose()
         End If
         WriteOutputLine(e.Data)
@@ -68,9 +68,9 @@ Partial Public Class frmMain
                     Invoke(New LogLineDelegate(AddressOf WriteOutputLine), Message)
                 Else
 
-                    ' CheckBoxSix sends output to the debug window instead of the main output box.
-                    If CheckBoxSix.Checked <> True Then
-                        InputTextBox.AppendText(Message & ResourceStrings.ReadEncodedString(13204))
+                    ' DebugWindowCheckBox sends output to the debug window instead of the main output box.
+                    If DebugWindowCheckBox.Checked <> True Then
+                        OutputTextBox.AppendText(Message & ResourceStrings.ReadEncodedString(13204))
                     Else
                         My.Forms.frmDebug.txtDebug.AppendText(Message & ResourceStrings.ReadEncodedString(13204))
                     End If
@@ -113,17 +113,17 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OnExitClick(sender As Object, e As EventArgs) Handles SaveProjectItem.Click
+    Private Sub OnExitClick(sender As Object, e As EventArgs) Handles ExitItem.Click
         Application.Exit()
     End Sub
 
-    Private Sub OnRunClick(sender As Object, e As EventArgs) Handles ButtonOne.Click
+    Private Sub OnCustomModeClick(sender As Object, e As EventArgs) Handles CustomModeButton.Click
 
-        InputTextBox.Clear()
+        OutputTextBox.Clear()
 
         ' The paths must exist before anything is saved or run; a script path only when one is
         ' known, as the save dialog below asks for it otherwise.
-        Dim ProceedWithCompile As Boolean = (File.Exists(BsmFileLabel.Text) AndAlso (_bsmFilePath = Nothing OrElse File.Exists(BsmPathLabel.Text)) AndAlso IO.Directory.Exists(OutputFolderLabel.Text))
+        Dim ProceedWithCompile As Boolean = (File.Exists(InputFileLabel.Text) AndAlso (_bsmFilePath = Nothing OrElse File.Exists(BsmPathLabel.Text)) AndAlso IO.Directory.Exists(OutputFolderLabel.Text))
 
         If ProceedWithCompile = True Then
             If MessageBox.Show(ResourceStrings.ReadEncodedString(13209), ResourceStrings.ReadEncodedString(13767), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
@@ -170,7 +170,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnBuildAllClick(sender As Object, e As EventArgs) Handles MenuItemFifteen.Click
+    Private Sub OpenScriptListPage(sender As Object, e As EventArgs) Handles MenuItemFifteen.Click
         OpenLink(SharedHelpers.BuildTarget.All)
     End Sub
 
@@ -178,7 +178,7 @@ Partial Public Class frmMain
     ''' Both branches write the same value. The settings entry always mirrors the checkbox's current
     ''' state. The same holds for the handlers below.
     ''' </summary>
-    Private Sub OnEnableToggleChanged(sender As Object, e As EventArgs) Handles ArgumentCheck.CheckedChanged
+    Private Sub OnArgumentCheckChanged(sender As Object, e As EventArgs) Handles ArgumentCheck.CheckedChanged
         If ArgumentCheck.Checked Then
             ArgumentTextBox.Enabled = True
             Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5106), ArgumentCheck.Checked)
@@ -188,23 +188,23 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnSettingCheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxOne.CheckedChanged
-        If CheckBoxOne.Checked Then
-            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5008), CheckBoxOne.Checked)
+    Private Sub OnOptionBChanged(sender As Object, e As EventArgs) Handles OptionBCheckBox.CheckedChanged
+        If OptionBCheckBox.Checked Then
+            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5008), OptionBCheckBox.Checked)
         Else
-            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5008), CheckBoxOne.Checked)
+            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5008), OptionBCheckBox.Checked)
         End If
     End Sub
 
-    Private Sub OnSecondSettingCheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxTwo.CheckedChanged
-        If CheckBoxTwo.Checked Then
-            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5052), CheckBoxTwo.Checked)
+    Private Sub OnOptionAChanged(sender As Object, e As EventArgs) Handles OptionACheckBox.CheckedChanged
+        If OptionACheckBox.Checked Then
+            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5052), OptionACheckBox.Checked)
         Else
-            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5052), CheckBoxTwo.Checked)
+            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5052), OptionACheckBox.Checked)
         End If
     End Sub
 
-    Private Sub OnOutputPathTextChanged(sender As Object, e As EventArgs) Handles ArgumentTextBox.TextChanged
+    Private Sub OnArgumentTextChanged(sender As Object, e As EventArgs) Handles ArgumentTextBox.TextChanged
         Try
             ' Runs on every keystroke. Write failures are ignored.
             SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12523), ArgumentTextBox.Text)
@@ -212,19 +212,19 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OnBuildReleaseClick(sender As Object, e As EventArgs) Handles MenuItemTen.Click
+    Private Sub OpenUpdateDownload(sender As Object, e As EventArgs) Handles MenuItemTen.Click
         OpenLink(SharedHelpers.BuildTarget.Release)
     End Sub
 
-    Private Sub OnThirdSettingCheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxFive.CheckedChanged
-        If CheckBoxFive.Checked Then
-            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4931), CheckBoxFive.Checked)
+    Private Sub OnOptionCChanged(sender As Object, e As EventArgs) Handles OptionCCheckBox.CheckedChanged
+        If OptionCCheckBox.Checked Then
+            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4931), OptionCCheckBox.Checked)
         Else
-            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4931), CheckBoxFive.Checked)
+            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4931), OptionCCheckBox.Checked)
         End If
     End Sub
 
-    Private Sub OnFourthSettingCheckedChanged(sender As Object, e As EventArgs) Handles AutoLoadCheckBox.CheckedChanged
+    Private Sub OnOptionDChanged(sender As Object, e As EventArgs) Handles AutoLoadCheckBox.CheckedChanged
         If AutoLoadCheckBox.Checked Then
             SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4863), AutoLoadCheckBox.Checked)
         Else
@@ -232,7 +232,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnFifthSettingCheckedChanged(sender As Object, e As EventArgs) Handles HtmlViewCheckBox.CheckedChanged
+    Private Sub OnHtmlViewChanged(sender As Object, e As EventArgs) Handles HtmlViewCheckBox.CheckedChanged
         If HtmlViewCheckBox.Checked Then
             SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4439), HtmlViewCheckBox.Checked)
         Else
@@ -240,10 +240,10 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnLoadFileClick(sender As Object, e As EventArgs) Handles MenuEntry10.Click
+    Private Sub ShowReadme(sender As Object, e As EventArgs) Handles MenuEntry10.Click
         If File.Exists(Application.StartupPath & ResourceStrings.ReadEncodedString(13804)) Then
             ' Reads a fixed file under the startup folder into the output box.
-            InputTextBox.Text = File.ReadAllText(Application.StartupPath & ResourceStrings.ReadEncodedString(13804))
+            OutputTextBox.Text = File.ReadAllText(Application.StartupPath & ResourceStrings.ReadEncodedString(13804))
         Else
             MsgBox(ResourceStrings.ReadEncodedString(13843), MsgBoxStyle.Critical)
         End If
@@ -253,27 +253,27 @@ Partial Public Class frmMain
         Dim result As DialogResult = My.Forms.frmOptions.ShowDialog()
     End Sub
 
-    Private Sub OnToggleWindowChecked(sender As Object, e As EventArgs) Handles CheckBoxSix.CheckedChanged
-        If CheckBoxSix.Checked Then
+    Private Sub OnDebugWindowChanged(sender As Object, e As EventArgs) Handles DebugWindowCheckBox.CheckedChanged
+        If DebugWindowCheckBox.Checked Then
             My.Forms.frmDebug.Show()
         Else
             My.Forms.frmDebug.Hide()
         End If
     End Sub
 
-    Private Sub OnBrowseFileClick(sender As Object, e As EventArgs) Handles ButtonFour.Click
+    Private Sub OnBrowseFileClick(sender As Object, e As EventArgs) Handles OpenFileButton.Click
         Dim OFD = New OpenFileDialog()
         OFD.Filter = ResourceStrings.ReadEncodedString(13916)
         If OFD.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Green text marks a path the user has chosen.
-            BsmFileLabel.Text = OFD.FileName
+            InputFileLabel.Text = OFD.FileName
             _previousTitle = OFD.FileName
             SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12477), OFD.FileName)
-            BsmFileLabel.ForeColor = System.Drawing.Color.Green
+            InputFileLabel.ForeColor = System.Drawing.Color.Green
         End If
     End Sub
 
-    Private Sub OnBrowseFolderClick(sender As Object, e As EventArgs) Handles ButtonThree.Click
+    Private Sub OnBrowseFolderClick(sender As Object, e As EventArgs) Handles OutputFolderButton.Click
         Dim FBD = New FolderBrowserDialog
         If FBD.ShowDialog() = Windows.Forms.DialogResult.OK Then
             OutputFolderLabel.Text = FBD.SelectedPath
@@ -283,7 +283,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub OnKillProcessesClick(sender As Object, e As EventArgs) Handles ActionButtonOne.Click
+    Private Sub OnKillProcessesClick(sender As Object, e As EventArgs) Handles StopButton.Click
         ' Get process reference.
         Try
             ' Kills every process with the tool's name, including ones this editor did not start.
@@ -317,7 +317,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OnOpenSettingsClick(sender As Object, e As EventArgs) Handles MenuItemSix.Click
+    Private Sub ShowScriptList(sender As Object, e As EventArgs) Handles MenuItemSix.Click
         My.Forms.frmBmsScripts.ShowDialog()
 
         ' Runs after the modal dialog closes. Setting _bsmFilePath lets the next run skip the save

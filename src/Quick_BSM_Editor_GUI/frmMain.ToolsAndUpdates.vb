@@ -9,11 +9,11 @@ Namespace Quick_BSM_Editor_GUI
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub ShowAbout(sender As Object, e As EventArgs) Handles MenuEntry08.Click
+    Private Sub ShowLatestVersion(sender As Object, e As EventArgs) Handles MenuEntry08.Click
         Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(13957) & SharedHelpers.FetchLatestVersion(), MsgBoxStyle.Information)
     End Sub
 
-    Private Sub RunExternalTool(sender As Object, e As EventArgs) Handles SaveAsProjectItem.Click
+    Private Sub RunToolWithoutArguments(sender As Object, e As EventArgs) Handles DemoItem.Click
 
         Dim p As New Process()
         p.StartInfo.UseShellExecute = False
@@ -34,25 +34,25 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OpenSelectedFile(sender As Object, e As EventArgs) Handles MenuEntry01.Click
-        If File.Exists(BsmFileLabel.Text) Then
-            SharedHelpers.InputFilePath = BsmFileLabel.Text
+    Private Sub ShowMd5Window(sender As Object, e As EventArgs) Handles MenuEntry01.Click
+        If File.Exists(InputFileLabel.Text) Then
+            SharedHelpers.InputFilePath = InputFileLabel.Text
             Dim res As DialogResult = frmScriptRunning.ShowDialog()
         Else
             Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(14026), MsgBoxStyle.Exclamation)
         End If
     End Sub
 
-    Private Sub OpenSelectedFileInViewer(sender As Object, e As EventArgs) Handles MenuEntry04.Click
-        If File.Exists(BsmFileLabel.Text) Then
-            SharedHelpers.InputFilePath = BsmFileLabel.Text
+    Private Sub ShowSizeWindow(sender As Object, e As EventArgs) Handles MenuEntry04.Click
+        If File.Exists(InputFileLabel.Text) Then
+            SharedHelpers.InputFilePath = InputFileLabel.Text
             Dim res As DialogResult = frmLocationPusher.ShowDialog()
         Else
             MsgBox(ResourceStrings.ReadEncodedString(14026), MsgBoxStyle.Exclamation)
         End If
     End Sub
 
-    Private Sub ToggleBackupOption(sender As Object, e As EventArgs) Handles BackupCheckBox.CheckedChanged
+    Private Sub OnOptionFChanged(sender As Object, e As EventArgs) Handles BackupCheckBox.CheckedChanged
         If BackupCheckBox.Checked = True Then
             Dim blnResultSaved = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4755), BackupCheckBox.Checked)
         Else
@@ -61,7 +61,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ToggleShowKeysOption(sender As Object, e As EventArgs) Handles OptionCheckOne.CheckedChanged
+    Private Sub OnOptionEChanged(sender As Object, e As EventArgs) Handles OptionCheckOne.CheckedChanged
         If OptionCheckOne.Checked = True Then
             Dim blnResultSaved = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4669), OptionCheckOne.Checked)
         Else
@@ -69,7 +69,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ToggleVerboseOption(sender As Object, e As EventArgs) Handles NinthOptionCheck.CheckedChanged
+    Private Sub OnOptionHChanged(sender As Object, e As EventArgs) Handles NinthOptionCheck.CheckedChanged
         If NinthOptionCheck.Checked = True Then
             Dim blnResultSaved = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4587), NinthOptionCheck.Checked)
         Else
@@ -77,7 +77,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ToggleSkipErrorsOption(sender As Object, e As EventArgs) Handles EighthOptionCheck.CheckedChanged
+    Private Sub OnOptionGChanged(sender As Object, e As EventArgs) Handles EighthOptionCheck.CheckedChanged
         If EighthOptionCheck.Checked = True Then
             Dim blnResultSaved = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4493), EighthOptionCheck.Checked)
         Else
@@ -85,7 +85,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ClearBackupFiles(sender As Object, e As EventArgs) Handles MenuItemNine.Click
+    Private Sub ClearCache(sender As Object, e As EventArgs) Handles MenuItemNine.Click
 
         Dim r As Boolean = MessageBox.Show(ResourceStrings.ReadEncodedString(14079), ResourceStrings.ReadEncodedString(10161), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes
 
@@ -100,7 +100,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ClearLog(sender As Object, e As EventArgs) Handles MenuItemFour.Click
+    Private Sub ForgetScript(sender As Object, e As EventArgs) Handles MenuItemFour.Click
         Try
             BsmPathLabel.Text = vbNullString
 
@@ -111,9 +111,9 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OpenSelectedFileInEditor(sender As Object, e As EventArgs) Handles MenuEntry07.Click
-        If File.Exists(BsmFileLabel.Text) Then
-            SharedHelpers.InputFilePath = BsmFileLabel.Text
+    Private Sub ShowCutterWindow(sender As Object, e As EventArgs) Handles MenuEntry07.Click
+        If File.Exists(InputFileLabel.Text) Then
+            SharedHelpers.InputFilePath = InputFileLabel.Text
             Dim res As DialogResult = frmScriptEditor.ShowDialog()
         Else
             Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(14026), MsgBoxStyle.Exclamation)
@@ -150,7 +150,7 @@ Partial Public Class frmMain
         HighlightSyntax(e)
     End Sub
 
-    Private Sub ShowVersion(sender As Object, e As EventArgs) Handles MenuEntry03.Click
+    Private Sub ShowInstalledVersion(sender As Object, e As EventArgs) Handles MenuEntry03.Click
         Dim ver As String = SharedHelpers.IniFile.ReadString(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(14625))
         Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(14640) & ver, MsgBoxStyle.Information)
     End Sub
@@ -162,18 +162,18 @@ Partial Public Class frmMain
         If LatestVer = Nothing Then Return
         If Not CheckVer.Trim = LatestVer.Trim Then
             If MessageBox.Show(ResourceStrings.ReadEncodedString(14697), ResourceStrings.ReadEncodedString(14806), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(14829)))
+                Invoke(Sub() OutputTextBox.AppendText(ResourceStrings.ReadEncodedString(14829)))
                 UpdateQBMS()
             Else
-                Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(14864)))
+                Invoke(Sub() OutputTextBox.AppendText(ResourceStrings.ReadEncodedString(14864)))
             End If
         Else
-            Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(14905)))
+            Invoke(Sub() OutputTextBox.AppendText(ResourceStrings.ReadEncodedString(14905)))
         End If
     End Sub
 
     Private Sub StartUpdateCheck(sender As Object, e As EventArgs) Handles MenuEntry12.Click
-        InputTextBox.AppendText(ResourceStrings.ReadEncodedString(14996))
+        OutputTextBox.AppendText(ResourceStrings.ReadEncodedString(14996))
         Dim T As New Threading.Thread(AddressOf CheckForUpdates)
         T.Start()
     End Sub
@@ -193,22 +193,22 @@ Partial Public Class frmMain
             If File.Exists(tempPath) Then
                 File.Delete(tempPath)
             End If
-            Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15207)))
+            Invoke(Sub() OutputTextBox.AppendText(ResourceStrings.ReadEncodedString(15207)))
             My.Computer.Network.DownloadFile(downloadurl, tempPath)
             Dim fi = FileIO.FileSystem.GetFileInfo(tempPath)
             newPath = fi.Directory.ToString
-            Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15264)))
+            Invoke(Sub() OutputTextBox.AppendText(ResourceStrings.ReadEncodedString(15264)))
             ZipExtract.Extract(tempPath, newPath, False)
             SharedHelpers.WaitMilliseconds(200)
             File.Copy(Application.StartupPath & ResourceStrings.ReadEncodedString(15311), Application.StartupPath & ResourceStrings.ReadEncodedString(15348), True)
             File.Copy(Application.StartupPath & ResourceStrings.ReadEncodedString(15387), Application.StartupPath & ResourceStrings.ReadEncodedString(15424), True)
-            Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15463)))
+            Invoke(Sub() OutputTextBox.AppendText(ResourceStrings.ReadEncodedString(15463)))
             Directory.Delete(Application.StartupPath & ResourceStrings.ReadEncodedString(15508), True)
             SharedHelpers.WaitMilliseconds(250)
             Directory.CreateDirectory(Application.StartupPath & ResourceStrings.ReadEncodedString(15508))
-            Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15519)))
+            Invoke(Sub() OutputTextBox.AppendText(ResourceStrings.ReadEncodedString(15519)))
             SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(14625), SharedHelpers.FetchLatestVersion())
-            Invoke(Sub() InputTextBox.AppendText(ResourceStrings.ReadEncodedString(15583)))
+            Invoke(Sub() OutputTextBox.AppendText(ResourceStrings.ReadEncodedString(15583)))
             Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(15622), MsgBoxStyle.Information)
         Catch ex As Exception
             Dim Y As DialogResult = MessageBox.Show(ex.Message)
@@ -217,24 +217,24 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ToggleSidebar(sender As Object, e As EventArgs) Handles ActionButtonTwo.Click
-        If Not GroupBoxTwo.Visible Then
+    Private Sub ToggleSidebar(sender As Object, e As EventArgs) Handles SidebarButton.Click
+        If Not SidebarGroupBox.Visible Then
             MainGroupBox.Size = New Point(Size.Width - 270, MainGroupBox.Size.Height)
             CodeEditor.Size = New Point(Size.Width - 270, CodeEditor.Height)
-            InputTextBox.Size = New Point(Size.Width - 270, InputTextBox.Height)
+            OutputTextBox.Size = New Point(Size.Width - 270, OutputTextBox.Height)
 
-            GroupBoxTwo.Visible = True
+            SidebarGroupBox.Visible = True
 
-            ActionButtonTwo.Cursor = Cursors.PanEast
-            ActionButtonTwo.Refresh()
+            SidebarButton.Cursor = Cursors.PanEast
+            SidebarButton.Refresh()
         Else
             'Quick Resize
             MainGroupBox.Size = New Point(Size.Width - 60, MainGroupBox.Size.Height)
             CodeEditor.Size = New Point(Size.Width - 60, CodeEditor.Height)
-            InputTextBox.Size = New Point(Size.Width - 60, InputTextBox.Height)
-            ActionButtonTwo.Cursor = Cursors.PanWest
-            ActionButtonTwo.Refresh()
-            GroupBoxTwo.Visible = False
+            OutputTextBox.Size = New Point(Size.Width - 60, OutputTextBox.Height)
+            SidebarButton.Cursor = Cursors.PanWest
+            SidebarButton.Refresh()
+            SidebarGroupBox.Visible = False
         End If
 
     End Sub

@@ -12,13 +12,13 @@ Partial Class frmMain
         Me.MainGroupBox = New System.Windows.Forms.GroupBox()
         Me.OutputFolderLabel = New System.Windows.Forms.Label()
         Me.BsmPathLabel = New System.Windows.Forms.Label()
-        Me.BsmFileLabel = New System.Windows.Forms.Label()
+        Me.InputFileLabel = New System.Windows.Forms.Label()
         Me.LabelOne = New System.Windows.Forms.Label()
         Me.LabelTwo = New System.Windows.Forms.Label()
         Me.LabelThree = New System.Windows.Forms.Label()
         Me.MainMenuStrip = New System.Windows.Forms.MenuStrip()
         Me.IconImageList = New System.Windows.Forms.ImageList(Me._components)
-        Me.GroupBoxTwo = New System.Windows.Forms.GroupBox()
+        Me.SidebarGroupBox = New System.Windows.Forms.GroupBox()
         Me.OptionsGroup = New System.Windows.Forms.GroupBox()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
@@ -39,22 +39,22 @@ Partial Class frmMain
         Me.BackupCheckBox = New System.Windows.Forms.CheckBox()
         Me.GroupBoxFive = New System.Windows.Forms.GroupBox()
         Me.AutoLoadCheckBox = New System.Windows.Forms.CheckBox()
-        Me.CheckBoxFive = New System.Windows.Forms.CheckBox()
+        Me.OptionCCheckBox = New System.Windows.Forms.CheckBox()
         Me.GroupBoxThree = New System.Windows.Forms.GroupBox()
-        Me.CheckBoxOne = New System.Windows.Forms.CheckBox()
-        Me.CheckBoxTwo = New System.Windows.Forms.CheckBox()
+        Me.OptionBCheckBox = New System.Windows.Forms.CheckBox()
+        Me.OptionACheckBox = New System.Windows.Forms.CheckBox()
         Me.ArgumentCheck = New System.Windows.Forms.CheckBox()
         Me.ArgumentTextBox = New System.Windows.Forms.TextBox()
-        Me.CheckBoxSix = New System.Windows.Forms.CheckBox()
-        Me.InputTextBox = New System.Windows.Forms.TextBox()
+        Me.DebugWindowCheckBox = New System.Windows.Forms.CheckBox()
+        Me.OutputTextBox = New System.Windows.Forms.TextBox()
         Me.InfoLabel = New System.Windows.Forms.Label()
         Me.HintTip = New System.Windows.Forms.ToolTip(Me._components)
         Me.CodeEditor = New FastColoredTextBoxNS.FastColoredTextBox()
-        Me.ActionButtonTwo = New System.Windows.Forms.Button()
+        Me.SidebarButton = New System.Windows.Forms.Button()
         Me.StatusBar = New System.Windows.Forms.StatusStrip()
         Me.StatusLabelOne = New System.Windows.Forms.ToolStripStatusLabel()
         Me.StatusLabel = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.BackupTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.StatusTimer = New System.Windows.Forms.Timer(Me._components)
         Me.MenuImageList = New System.Windows.Forms.ImageList(Me._components)
         Me.AutoSaveTimer = New System.Windows.Forms.Timer(Me._components)
         Me.PictureBox10 = New System.Windows.Forms.PictureBox()
@@ -68,17 +68,17 @@ Partial Class frmMain
         Me.ImageBoxSix = New System.Windows.Forms.PictureBox()
         Me.ImageBoxSeven = New System.Windows.Forms.PictureBox()
         Me.ImageBoxEight = New System.Windows.Forms.PictureBox()
-        Me.ButtonThree = New System.Windows.Forms.Button()
-        Me.ActionButtonOne = New System.Windows.Forms.Button()
+        Me.OutputFolderButton = New System.Windows.Forms.Button()
+        Me.StopButton = New System.Windows.Forms.Button()
         Me.BuildButton = New System.Windows.Forms.Button()
-        Me.ButtonFour = New System.Windows.Forms.Button()
-        Me.ButtonOne = New System.Windows.Forms.Button()
+        Me.OpenFileButton = New System.Windows.Forms.Button()
+        Me.CustomModeButton = New System.Windows.Forms.Button()
         Me.MenuEntry14 = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuEntry15 = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuEntry16 = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveSeparator = New System.Windows.Forms.ToolStripSeparator()
-        Me.SaveProjectItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SaveAsProjectItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ExitItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DemoItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuItemOne = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuItemFour = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuItemTwo = New System.Windows.Forms.ToolStripMenuItem()
@@ -121,7 +121,7 @@ Partial Class frmMain
         Me.MenuItemTwelve = New System.Windows.Forms.ToolStripMenuItem()
         Me.MainGroupBox.SuspendLayout()
         Me.MainMenuStrip.SuspendLayout()
-        Me.GroupBoxTwo.SuspendLayout()
+        Me.SidebarGroupBox.SuspendLayout()
         Me.OptionsGroup.SuspendLayout()
         Me.GroupBoxFour.SuspendLayout()
         Me.GroupBoxFive.SuspendLayout()
@@ -146,7 +146,7 @@ Partial Class frmMain
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.MainGroupBox.Controls.Add(Me.OutputFolderLabel)
         Me.MainGroupBox.Controls.Add(Me.BsmPathLabel)
-        Me.MainGroupBox.Controls.Add(Me.BsmFileLabel)
+        Me.MainGroupBox.Controls.Add(Me.InputFileLabel)
         Me.MainGroupBox.Controls.Add(Me.LabelOne)
         Me.MainGroupBox.Controls.Add(Me.LabelTwo)
         Me.MainGroupBox.Controls.Add(Me.LabelThree)
@@ -175,14 +175,14 @@ Partial Class frmMain
         Me.BsmPathLabel.TabIndex = 1
         Me.BsmPathLabel.Text = "..."
         '
-        'BsmFileLabel
+        'InputFileLabel
         '
-        Me.BsmFileLabel.AutoSize = True
-        Me.BsmFileLabel.Location = New System.Drawing.Point(110, 16)
-        Me.BsmFileLabel.Name = "lblBmsVersion"
-        Me.BsmFileLabel.Size = New System.Drawing.Size(19, 13)
-        Me.BsmFileLabel.TabIndex = 1
-        Me.BsmFileLabel.Text = "..."
+        Me.InputFileLabel.AutoSize = True
+        Me.InputFileLabel.Location = New System.Drawing.Point(110, 16)
+        Me.InputFileLabel.Name = "lblBmsVersion"
+        Me.InputFileLabel.Size = New System.Drawing.Size(19, 13)
+        Me.InputFileLabel.TabIndex = 1
+        Me.InputFileLabel.Text = "..."
         '
         'LabelOne
         '
@@ -231,21 +231,21 @@ Partial Class frmMain
         Me.IconImageList.Images.SetKeyName(3, "convert.ico")
         Me.IconImageList.Images.SetKeyName(4, "exit.ico")
         '
-        'GroupBoxTwo
+        'SidebarGroupBox
         '
-        Me.GroupBoxTwo.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.SidebarGroupBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.GroupBoxTwo.Controls.Add(Me.OptionsGroup)
-        Me.GroupBoxTwo.Controls.Add(Me.GroupBoxFour)
-        Me.GroupBoxTwo.Controls.Add(Me.GroupBoxFive)
-        Me.GroupBoxTwo.Controls.Add(Me.GroupBoxThree)
-        Me.GroupBoxTwo.Location = New System.Drawing.Point(793, 38)
-        Me.GroupBoxTwo.Name = "bsip_box"
-        Me.GroupBoxTwo.Size = New System.Drawing.Size(206, 646)
-        Me.GroupBoxTwo.TabIndex = 6
-        Me.GroupBoxTwo.TabStop = False
-        Me.GroupBoxTwo.Text = Global.Helpers.ResourceStrings.ReadEncodedString(4029)
-        Me.GroupBoxTwo.Visible = False
+        Me.SidebarGroupBox.Controls.Add(Me.OptionsGroup)
+        Me.SidebarGroupBox.Controls.Add(Me.GroupBoxFour)
+        Me.SidebarGroupBox.Controls.Add(Me.GroupBoxFive)
+        Me.SidebarGroupBox.Controls.Add(Me.GroupBoxThree)
+        Me.SidebarGroupBox.Location = New System.Drawing.Point(793, 38)
+        Me.SidebarGroupBox.Name = "bsip_box"
+        Me.SidebarGroupBox.Size = New System.Drawing.Size(206, 646)
+        Me.SidebarGroupBox.TabIndex = 6
+        Me.SidebarGroupBox.TabStop = False
+        Me.SidebarGroupBox.Text = Global.Helpers.ResourceStrings.ReadEncodedString(4029)
+        Me.SidebarGroupBox.Visible = False
         '
         'OptionsGroup
         '
@@ -430,7 +430,7 @@ Partial Class frmMain
         'GroupBoxFive
         '
         Me.GroupBoxFive.Controls.Add(Me.AutoLoadCheckBox)
-        Me.GroupBoxFive.Controls.Add(Me.CheckBoxFive)
+        Me.GroupBoxFive.Controls.Add(Me.OptionCCheckBox)
         Me.GroupBoxFive.Controls.Add(Me.ImageBoxNine)
         Me.GroupBoxFive.Controls.Add(Me.ImageBoxFive)
         Me.GroupBoxFive.Location = New System.Drawing.Point(6, 179)
@@ -450,20 +450,20 @@ Partial Class frmMain
         Me.AutoLoadCheckBox.Text = "Enable Motion Blur"
         Me.AutoLoadCheckBox.UseVisualStyleBackColor = True
         '
-        'CheckBoxFive
+        'OptionCCheckBox
         '
-        Me.CheckBoxFive.AutoSize = True
-        Me.CheckBoxFive.Location = New System.Drawing.Point(24, 34)
-        Me.CheckBoxFive.Name = "chk_shadows"
-        Me.CheckBoxFive.Size = New System.Drawing.Size(112, 17)
-        Me.CheckBoxFive.TabIndex = 0
-        Me.CheckBoxFive.Text = "Enable Shadows"
-        Me.CheckBoxFive.UseVisualStyleBackColor = True
+        Me.OptionCCheckBox.AutoSize = True
+        Me.OptionCCheckBox.Location = New System.Drawing.Point(24, 34)
+        Me.OptionCCheckBox.Name = "chk_shadows"
+        Me.OptionCCheckBox.Size = New System.Drawing.Size(112, 17)
+        Me.OptionCCheckBox.TabIndex = 0
+        Me.OptionCCheckBox.Text = "Enable Shadows"
+        Me.OptionCCheckBox.UseVisualStyleBackColor = True
         '
         'GroupBoxThree
         '
-        Me.GroupBoxThree.Controls.Add(Me.CheckBoxOne)
-        Me.GroupBoxThree.Controls.Add(Me.CheckBoxTwo)
+        Me.GroupBoxThree.Controls.Add(Me.OptionBCheckBox)
+        Me.GroupBoxThree.Controls.Add(Me.OptionACheckBox)
         Me.GroupBoxThree.Controls.Add(Me.ArgumentCheck)
         Me.GroupBoxThree.Controls.Add(Me.ImageBoxSix)
         Me.GroupBoxThree.Controls.Add(Me.ImageBoxSeven)
@@ -476,25 +476,25 @@ Partial Class frmMain
         Me.GroupBoxThree.TabStop = False
         Me.GroupBoxThree.Text = "SCTI (System_Config_Inputs)"
         '
-        'CheckBoxOne
+        'OptionBCheckBox
         '
-        Me.CheckBoxOne.AutoSize = True
-        Me.CheckBoxOne.Location = New System.Drawing.Point(24, 30)
-        Me.CheckBoxOne.Name = "chk_smooth_shading"
-        Me.CheckBoxOne.Size = New System.Drawing.Size(71, 17)
-        Me.CheckBoxOne.TabIndex = 1
-        Me.CheckBoxOne.Text = "Shading"
-        Me.CheckBoxOne.UseVisualStyleBackColor = True
+        Me.OptionBCheckBox.AutoSize = True
+        Me.OptionBCheckBox.Location = New System.Drawing.Point(24, 30)
+        Me.OptionBCheckBox.Name = "chk_smooth_shading"
+        Me.OptionBCheckBox.Size = New System.Drawing.Size(71, 17)
+        Me.OptionBCheckBox.TabIndex = 1
+        Me.OptionBCheckBox.Text = "Shading"
+        Me.OptionBCheckBox.UseVisualStyleBackColor = True
         '
-        'CheckBoxTwo
+        'OptionACheckBox
         '
-        Me.CheckBoxTwo.AutoSize = True
-        Me.CheckBoxTwo.Location = New System.Drawing.Point(24, 52)
-        Me.CheckBoxTwo.Name = "chk_screen_blur"
-        Me.CheckBoxTwo.Size = New System.Drawing.Size(90, 17)
-        Me.CheckBoxTwo.TabIndex = 1
-        Me.CheckBoxTwo.Text = "Screen Blur"
-        Me.CheckBoxTwo.UseVisualStyleBackColor = True
+        Me.OptionACheckBox.AutoSize = True
+        Me.OptionACheckBox.Location = New System.Drawing.Point(24, 52)
+        Me.OptionACheckBox.Name = "chk_screen_blur"
+        Me.OptionACheckBox.Size = New System.Drawing.Size(90, 17)
+        Me.OptionACheckBox.TabIndex = 1
+        Me.OptionACheckBox.Text = "Screen Blur"
+        Me.OptionACheckBox.UseVisualStyleBackColor = True
         '
         'ArgumentCheck
         '
@@ -513,30 +513,30 @@ Partial Class frmMain
         Me.ArgumentTextBox.Size = New System.Drawing.Size(142, 20)
         Me.ArgumentTextBox.TabIndex = 0
         '
-        'CheckBoxSix
+        'DebugWindowCheckBox
         '
-        Me.CheckBoxSix.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.CheckBoxSix.AutoSize = True
-        Me.CheckBoxSix.Location = New System.Drawing.Point(149, 456)
-        Me.CheckBoxSix.Name = "chk_aa"
-        Me.CheckBoxSix.Size = New System.Drawing.Size(90, 17)
-        Me.CheckBoxSix.TabIndex = 7
-        Me.CheckBoxSix.Text = "Anti-Aliasing"
-        Me.CheckBoxSix.UseVisualStyleBackColor = True
+        Me.DebugWindowCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.DebugWindowCheckBox.AutoSize = True
+        Me.DebugWindowCheckBox.Location = New System.Drawing.Point(149, 456)
+        Me.DebugWindowCheckBox.Name = "chk_aa"
+        Me.DebugWindowCheckBox.Size = New System.Drawing.Size(90, 17)
+        Me.DebugWindowCheckBox.TabIndex = 7
+        Me.DebugWindowCheckBox.Text = "Anti-Aliasing"
+        Me.DebugWindowCheckBox.UseVisualStyleBackColor = True
         '
-        'InputTextBox
+        'OutputTextBox
         '
-        Me.InputTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.OutputTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.InputTextBox.BackColor = System.Drawing.Color.Black
-        Me.InputTextBox.ForeColor = System.Drawing.Color.White
-        Me.InputTextBox.Location = New System.Drawing.Point(12, 486)
-        Me.InputTextBox.Multiline = True
-        Me.InputTextBox.Name = "txt_scti_revision"
-        Me.InputTextBox.ReadOnly = True
-        Me.InputTextBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.InputTextBox.Size = New System.Drawing.Size(772, 198)
-        Me.InputTextBox.TabIndex = 8
+        Me.OutputTextBox.BackColor = System.Drawing.Color.Black
+        Me.OutputTextBox.ForeColor = System.Drawing.Color.White
+        Me.OutputTextBox.Location = New System.Drawing.Point(12, 486)
+        Me.OutputTextBox.Multiline = True
+        Me.OutputTextBox.Name = "txt_scti_revision"
+        Me.OutputTextBox.ReadOnly = True
+        Me.OutputTextBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.OutputTextBox.Size = New System.Drawing.Size(772, 198)
+        Me.OutputTextBox.TabIndex = 8
         '
         'InfoLabel
         '
@@ -572,18 +572,18 @@ Partial Class frmMain
         Me.CodeEditor.TabIndex = 12
         Me.CodeEditor.Text = "..."
         '
-        'ActionButtonTwo
+        'SidebarButton
         '
-        Me.ActionButtonTwo.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.ActionButtonTwo.BackColor = System.Drawing.SystemColors.GradientActiveCaption
-        Me.ActionButtonTwo.Cursor = System.Windows.Forms.Cursors.PanWest
-        Me.ActionButtonTwo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.ActionButtonTwo.Location = New System.Drawing.Point(1005, 207)
-        Me.ActionButtonTwo.Name = "Button1"
-        Me.ActionButtonTwo.Size = New System.Drawing.Size(21, 259)
-        Me.ActionButtonTwo.TabIndex = 13
-        Me.ActionButtonTwo.Text = "SB"
-        Me.ActionButtonTwo.UseVisualStyleBackColor = False
+        Me.SidebarButton.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.SidebarButton.BackColor = System.Drawing.SystemColors.GradientActiveCaption
+        Me.SidebarButton.Cursor = System.Windows.Forms.Cursors.PanWest
+        Me.SidebarButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.SidebarButton.Location = New System.Drawing.Point(1005, 207)
+        Me.SidebarButton.Name = "Button1"
+        Me.SidebarButton.Size = New System.Drawing.Size(21, 259)
+        Me.SidebarButton.TabIndex = 13
+        Me.SidebarButton.Text = "SB"
+        Me.SidebarButton.UseVisualStyleBackColor = False
         '
         'StatusBar
         '
@@ -742,32 +742,32 @@ Partial Class frmMain
         Me.ImageBoxEight.TabStop = False
         Me.HintTip.SetToolTip(Me.ImageBoxEight, "Unsupported mode. Activation leads to game crash!")
         '
-        'ButtonThree
+        'OutputFolderButton
         '
-        Me.ButtonThree.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ButtonThree.ImageIndex = 0
-        Me.ButtonThree.ImageList = Me.IconImageList
-        Me.ButtonThree.Location = New System.Drawing.Point(664, 447)
-        Me.ButtonThree.Name = "btn_Save_dcrt"
-        Me.ButtonThree.Size = New System.Drawing.Size(120, 33)
-        Me.ButtonThree.TabIndex = 4
-        Me.ButtonThree.Text = "&Save As..."
-        Me.ButtonThree.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.ButtonThree.UseVisualStyleBackColor = True
+        Me.OutputFolderButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.OutputFolderButton.ImageIndex = 0
+        Me.OutputFolderButton.ImageList = Me.IconImageList
+        Me.OutputFolderButton.Location = New System.Drawing.Point(664, 447)
+        Me.OutputFolderButton.Name = "btn_Save_dcrt"
+        Me.OutputFolderButton.Size = New System.Drawing.Size(120, 33)
+        Me.OutputFolderButton.TabIndex = 4
+        Me.OutputFolderButton.Text = "&Save As..."
+        Me.OutputFolderButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.OutputFolderButton.UseVisualStyleBackColor = True
         '
-        'ActionButtonOne
+        'StopButton
         '
-        Me.ActionButtonOne.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.ActionButtonOne.ImageIndex = 4
-        Me.ActionButtonOne.ImageList = Me.IconImageList
-        Me.ActionButtonOne.Location = New System.Drawing.Point(512, 447)
-        Me.ActionButtonOne.Name = "btn_about"
-        Me.ActionButtonOne.Size = New System.Drawing.Size(120, 33)
-        Me.ActionButtonOne.TabIndex = 4
-        Me.ActionButtonOne.Text = "E&xit...."
-        Me.ActionButtonOne.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.ActionButtonOne.UseVisualStyleBackColor = True
-        Me.ActionButtonOne.Visible = False
+        Me.StopButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.StopButton.ImageIndex = 4
+        Me.StopButton.ImageList = Me.IconImageList
+        Me.StopButton.Location = New System.Drawing.Point(512, 447)
+        Me.StopButton.Name = "btn_about"
+        Me.StopButton.Size = New System.Drawing.Size(120, 33)
+        Me.StopButton.TabIndex = 4
+        Me.StopButton.Text = "E&xit...."
+        Me.StopButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.StopButton.UseVisualStyleBackColor = True
+        Me.StopButton.Visible = False
         '
         'BuildButton
         '
@@ -782,35 +782,35 @@ Partial Class frmMain
         Me.BuildButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.BuildButton.UseVisualStyleBackColor = True
         '
-        'ButtonFour
+        'OpenFileButton
         '
-        Me.ButtonFour.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.ButtonFour.ImageIndex = 1
-        Me.ButtonFour.ImageList = Me.IconImageList
-        Me.ButtonFour.Location = New System.Drawing.Point(12, 447)
-        Me.ButtonFour.Name = "btn_Open"
-        Me.ButtonFour.Size = New System.Drawing.Size(120, 33)
-        Me.ButtonFour.TabIndex = 4
-        Me.ButtonFour.Text = "&Open File..."
-        Me.ButtonFour.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.ButtonFour.UseVisualStyleBackColor = True
+        Me.OpenFileButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.OpenFileButton.ImageIndex = 1
+        Me.OpenFileButton.ImageList = Me.IconImageList
+        Me.OpenFileButton.Location = New System.Drawing.Point(12, 447)
+        Me.OpenFileButton.Name = "btn_Open"
+        Me.OpenFileButton.Size = New System.Drawing.Size(120, 33)
+        Me.OpenFileButton.TabIndex = 4
+        Me.OpenFileButton.Text = "&Open File..."
+        Me.OpenFileButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.OpenFileButton.UseVisualStyleBackColor = True
         '
-        'ButtonOne
+        'CustomModeButton
         '
-        Me.ButtonOne.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.ButtonOne.ImageIndex = 2
-        Me.ButtonOne.ImageList = Me.IconImageList
-        Me.ButtonOne.Location = New System.Drawing.Point(260, 447)
-        Me.ButtonOne.Name = "btn_custom_mode"
-        Me.ButtonOne.Size = New System.Drawing.Size(120, 33)
-        Me.ButtonOne.TabIndex = 4
-        Me.ButtonOne.Text = "Cu&stom Mode"
-        Me.ButtonOne.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.ButtonOne.UseVisualStyleBackColor = True
+        Me.CustomModeButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CustomModeButton.ImageIndex = 2
+        Me.CustomModeButton.ImageList = Me.IconImageList
+        Me.CustomModeButton.Location = New System.Drawing.Point(260, 447)
+        Me.CustomModeButton.Name = "btn_custom_mode"
+        Me.CustomModeButton.Size = New System.Drawing.Size(120, 33)
+        Me.CustomModeButton.TabIndex = 4
+        Me.CustomModeButton.Text = "Cu&stom Mode"
+        Me.CustomModeButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.CustomModeButton.UseVisualStyleBackColor = True
         '
         'MenuEntry14
         '
-        Me.MenuEntry14.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuEntry15, Me.MenuEntry16, Me.SaveSeparator, Me.SaveProjectItem, Me.SaveAsProjectItem})
+        Me.MenuEntry14.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuEntry15, Me.MenuEntry16, Me.SaveSeparator, Me.ExitItem, Me.DemoItem})
         Me.MenuEntry14.Image = CType(resources.GetObject("fileMenuItem.Image"), System.Drawing.Image)
         Me.MenuEntry14.Name = "fileMenuItem"
         Me.MenuEntry14.Size = New System.Drawing.Size(81, 24)
@@ -833,17 +833,17 @@ Partial Class frmMain
         Me.SaveSeparator.Name = "utilisToolStripMenuItem"
         Me.SaveSeparator.Size = New System.Drawing.Size(157, 6)
         '
-        'SaveProjectItem
+        'ExitItem
         '
-        Me.SaveProjectItem.Name = "playerToolStripMenuItem"
-        Me.SaveProjectItem.Size = New System.Drawing.Size(160, 22)
-        Me.SaveProjectItem.Text = "&Exit"
+        Me.ExitItem.Name = "playerToolStripMenuItem"
+        Me.ExitItem.Size = New System.Drawing.Size(160, 22)
+        Me.ExitItem.Text = "&Exit"
         '
-        'SaveAsProjectItem
+        'DemoItem
         '
-        Me.SaveAsProjectItem.Name = "undoToolStripMenuItem"
-        Me.SaveAsProjectItem.Size = New System.Drawing.Size(160, 22)
-        Me.SaveAsProjectItem.Text = "&Demo."
+        Me.DemoItem.Name = "undoToolStripMenuItem"
+        Me.DemoItem.Size = New System.Drawing.Size(160, 22)
+        Me.DemoItem.Text = "&Demo."
         '
         'MenuItemOne
         '
@@ -1099,17 +1099,17 @@ Partial Class frmMain
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1026, 728)
         Me.Controls.Add(Me.StatusBar)
-        Me.Controls.Add(Me.ActionButtonTwo)
+        Me.Controls.Add(Me.SidebarButton)
         Me.Controls.Add(Me.CodeEditor)
         Me.Controls.Add(Me.InfoLabel)
-        Me.Controls.Add(Me.InputTextBox)
-        Me.Controls.Add(Me.CheckBoxSix)
-        Me.Controls.Add(Me.GroupBoxTwo)
-        Me.Controls.Add(Me.ButtonThree)
-        Me.Controls.Add(Me.ActionButtonOne)
+        Me.Controls.Add(Me.OutputTextBox)
+        Me.Controls.Add(Me.DebugWindowCheckBox)
+        Me.Controls.Add(Me.SidebarGroupBox)
+        Me.Controls.Add(Me.OutputFolderButton)
+        Me.Controls.Add(Me.StopButton)
         Me.Controls.Add(Me.BuildButton)
-        Me.Controls.Add(Me.ButtonFour)
-        Me.Controls.Add(Me.ButtonOne)
+        Me.Controls.Add(Me.OpenFileButton)
+        Me.Controls.Add(Me.CustomModeButton)
         Me.Controls.Add(Me.MainGroupBox)
         Me.Controls.Add(Me.MainMenuStrip)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -1122,7 +1122,7 @@ Partial Class frmMain
         Me.MainGroupBox.PerformLayout()
         Me.MainMenuStrip.ResumeLayout(False)
         Me.MainMenuStrip.PerformLayout()
-        Me.GroupBoxTwo.ResumeLayout(False)
+        Me.SidebarGroupBox.ResumeLayout(False)
         Me.OptionsGroup.ResumeLayout(False)
         Me.OptionsGroup.PerformLayout()
         Me.GroupBoxFour.ResumeLayout(False)

@@ -92,8 +92,8 @@ Partial Public Class frmMain
     Friend WithEvents NewProjectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenProjectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents SaveProjectItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SaveAsProjectItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DemoItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents IconImageList As System.Windows.Forms.ImageList
     Friend WithEvents MenuImageList As System.Windows.Forms.ImageList
     Friend WithEvents QuickListItem As System.Windows.Forms.ToolStripMenuItem

@@ -18,7 +18,7 @@ Public Class MainWindowTests
         Ui.Run(Sub()
                    Dim main As frmMain = RunTests.OpenWithPaths("12498=" & Path.Combine(Work, "missing"))
                    Assert.Equal("get SIZE long", main.CodeEditor.Text)
-                   Assert.Equal(Color.Green, main.BsmFileLabel.ForeColor)
+                   Assert.Equal(Color.Green, main.InputFileLabel.ForeColor)
                    Assert.Equal(Color.Green, main.BsmPathLabel.ForeColor)
                    Assert.Equal(Color.Red, main.OutputFolderLabel.ForeColor)
                End Sub)
@@ -28,11 +28,11 @@ Public Class MainWindowTests
     Public Sub TheSidebarOpensAndCloses()
         Ui.Run(Sub()
                    Dim main As frmMain = RunTests.OpenWithPaths()
-                   main.ActionButtonTwo.PerformClick()
-                   Assert.True(main.GroupBoxTwo.Visible)
+                   main.SidebarButton.PerformClick()
+                   Assert.True(main.SidebarGroupBox.Visible)
                    Assert.Equal(main.Width - 270, main.CodeEditor.Width)
-                   main.ActionButtonTwo.PerformClick()
-                   Assert.False(main.GroupBoxTwo.Visible)
+                   main.SidebarButton.PerformClick()
+                   Assert.False(main.SidebarGroupBox.Visible)
                    Assert.Equal(main.Width - 60, main.CodeEditor.Width)
                End Sub)
     End Sub
@@ -41,7 +41,7 @@ Public Class MainWindowTests
     Public Sub OptionsAndTextBoxesAreKeptInTheSettings()
         Ui.Run(Sub()
                    Dim main As frmMain = RunTests.OpenWithPaths()
-                   main.CheckBoxOne.Checked = True
+                   main.OptionBCheckBox.Checked = True
                    main.ArgumentCheck.Checked = True
                    main.ArgumentTextBox.Text = "4x"
                    main.Co3TextBox.Text = "RAM"
@@ -57,7 +57,7 @@ Public Class MainWindowTests
     Public Sub ExitClosesTheProgram()
         Ui.Run(Sub()
                    Dim main As frmMain = RunTests.OpenWithPaths()
-                   main.SaveProjectItem.PerformClick()
+                   main.ExitItem.PerformClick()
                    Assert.True(WaitFor(Function() Not main.Visible))
                End Sub)
     End Sub
@@ -109,7 +109,7 @@ Public Class MainWindowTests
         Ui.Run(Sub()
                    Dim main As frmMain = RunTests.OpenWithPaths()
                    main.MenuItemEleven.PerformClick()
-                   Assert.Equal("", main.BsmFileLabel.Text)
+                   Assert.Equal("", main.InputFileLabel.Text)
                    Assert.Equal("", New clsInI.IniReader(SettingsFile).ReadString("4029", "12477"))
                End Sub)
     End Sub
@@ -120,7 +120,7 @@ Public Class MainWindowTests
                    Dim main As frmMain = RunTests.OpenWithPaths("12498=")
                    Dim folder As String = Directory.CreateDirectory(Path.Combine(Work, "chosen")).FullName
                    Using answers As New Answers(Choose(folder))
-                       main.ButtonThree.PerformClick()
+                       main.OutputFolderButton.PerformClick()
                    End Using
                    Assert.Equal(folder, main.OutputFolderLabel.Text)
                    Assert.Equal(folder, New clsInI.IniReader(SettingsFile).ReadString("4029", "12498"))
@@ -137,7 +137,7 @@ Public Class MainWindowTests
                        main.MenuEntry16.PerformClick()
                    End Using
                    Assert.Equal("", main.CodeEditor.Text)
-                   Assert.Equal("", main.BsmFileLabel.Text & main.BsmPathLabel.Text & main.OutputFolderLabel.Text)
+                   Assert.Equal("", main.InputFileLabel.Text & main.BsmPathLabel.Text & main.OutputFolderLabel.Text)
                End Sub)
     End Sub
 
@@ -154,7 +154,7 @@ Public Class MainWindowTests
                    GetType(frmMain).GetMethod("LoadIniFile", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {project})
                    Assert.Equal("idstring OTHER", main.CodeEditor.Text)
                    Assert.Equal(Color.Red, main.OutputFolderLabel.ForeColor)
-                   Assert.True(main.CheckBoxFive.Checked)
+                   Assert.True(main.OptionCCheckBox.Checked)
                    Assert.Equal("12.5", main.Co4TextBox.Text)
                End Sub)
     End Sub
@@ -193,7 +193,7 @@ Public Class MainWindowTests
                    Dim readme As String = Application.StartupPath & "13804"
                    File.WriteAllText(readme, "read me")
                    main.MenuEntry10.PerformClick()
-                   Assert.Equal("read me", main.InputTextBox.Text)
+                   Assert.Equal("read me", main.OutputTextBox.Text)
                    File.Delete(readme)
                    Using answers As New Answers(Click("OK"))
                        main.MenuEntry10.PerformClick()

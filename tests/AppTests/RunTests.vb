@@ -26,8 +26,8 @@ Public Class RunTests
                    Dim main As frmMain = OpenWithPaths("12540=RUNWAY7", "5008=True")
                    main.BuildButton.PerformClick()
                    Assert.False(main.CodeEditor.Enabled)
-                   Assert.True(WaitFor(Function() main.InputTextBox.Text.Contains("13163") AndAlso main.CodeEditor.Enabled))
-                   Dim lines As String() = OutputLines(main.InputTextBox.Text)
+                   Assert.True(WaitFor(Function() main.OutputTextBox.Text.Contains("13163") AndAlso main.CodeEditor.Enabled))
+                   Dim lines As String() = OutputLines(main.OutputTextBox.Text)
                    Assert.Contains(lines, Function(l) l.StartsWith("13155RUNWAY7") AndAlso l.Contains("13118") AndAlso l.Contains(Path.Combine(Work, "script.bms")) AndAlso l.EndsWith("13158" & Path.Combine(Work, "out") & "13152"))
                    Assert.Contains(lines, Function(l) l = "13163" & Path.Combine(Work, "script.bms") & "13178" & Path.Combine(Work, "input.bin") & "13178" & Path.Combine(Work, "out") & "13152")
                End Sub)
@@ -70,12 +70,12 @@ Public Class RunTests
         Ui.Run(Sub()
                    Dim main As frmMain = OpenWithPaths()
                    Using answers As New Answers(Click("No"), Click("Yes"))
-                       main.ButtonOne.PerformClick()
+                       main.CustomModeButton.PerformClick()
                        Assert.True(main.CodeEditor.Enabled)
-                       main.ButtonOne.PerformClick()
+                       main.CustomModeButton.PerformClick()
                        Assert.Equal(2, answers.Messages.Count)
                    End Using
-                   Assert.True(WaitFor(Function() main.InputTextBox.Text.Contains("13163" & Path.Combine(Work, "script.bms")) AndAlso main.CodeEditor.Enabled))
+                   Assert.True(WaitFor(Function() main.OutputTextBox.Text.Contains("13163" & Path.Combine(Work, "script.bms")) AndAlso main.CodeEditor.Enabled))
                End Sub)
     End Sub
 
@@ -85,11 +85,11 @@ Public Class RunTests
                    Dim main As frmMain = OpenWithPaths("12498=" & Path.Combine(Work, "missing"))
                    Using answers As New Answers(Click("OK"), Click("OK"))
                        main.BuildButton.PerformClick()
-                       main.ButtonOne.PerformClick()
+                       main.CustomModeButton.PerformClick()
                        Assert.Equal({"12899", "12899"}, answers.Messages)
                    End Using
                    Assert.True(main.CodeEditor.Enabled)
-                   Assert.Equal("", main.InputTextBox.Text)
+                   Assert.Equal("", main.OutputTextBox.Text)
                End Sub)
     End Sub
 
@@ -98,10 +98,10 @@ Public Class RunTests
         Ui.Run(Sub()
                    Dim main As frmMain = OpenWithPaths()
                    main.BuildButton.PerformClick()
-                   Assert.True(main.ActionButtonOne.Visible)
-                   main.ActionButtonOne.PerformClick()
+                   Assert.True(main.StopButton.Visible)
+                   main.StopButton.PerformClick()
                    Assert.True(main.CodeEditor.Enabled)
-                   Assert.False(main.ActionButtonOne.Visible)
+                   Assert.False(main.StopButton.Visible)
                End Sub)
     End Sub
 
@@ -109,12 +109,12 @@ Public Class RunTests
     Public Sub TheDebugWindowTakesTheOutputWhileItIsOn()
         Ui.Run(Sub()
                    Dim main As frmMain = OpenWithPaths()
-                   main.CheckBoxSix.Checked = True
+                   main.DebugWindowCheckBox.Checked = True
                    Assert.True(My.Forms.frmDebug.Visible)
                    main.BuildButton.PerformClick()
                    Assert.True(WaitFor(Function() My.Forms.frmDebug.txtDebug.Text.Contains("13163") AndAlso main.CodeEditor.Enabled))
-                   Assert.Equal("", main.InputTextBox.Text)
-                   main.CheckBoxSix.Checked = False
+                   Assert.Equal("", main.OutputTextBox.Text)
+                   main.DebugWindowCheckBox.Checked = False
                    Assert.False(My.Forms.frmDebug.Visible)
                End Sub)
     End Sub
@@ -145,14 +145,14 @@ Public Class RunTests
         Ui.Run(Sub()
                    Dim main As frmMain = OpenWithPaths()
                    main.QuickListItem.PerformClick()
-                   Assert.Equal("15655", main.InputTextBox.Text.Trim())
+                   Assert.Equal("15655", main.OutputTextBox.Text.Trim())
                    Using answers As New Answers(Click("OK"), Click("OK"))
-                       main.SaveAsProjectItem.PerformClick()
+                       main.DemoItem.PerformClick()
                        Assert.StartsWith("usage:", answers.Messages.Single())
                        ' A tool that prints more than a pipe holds, on both streams, is read to its end.
                        File.WriteAllText(Application.StartupPath & "12673", "#!/bin/sh" & vbLf & "if timeout 10 sh -c 'seq 20000; seq 20000 >&2'; then echo finished; fi" & vbLf)
                        Process.Start("chmod", "+x " & Application.StartupPath & "12673").WaitForExit()
-                       main.SaveAsProjectItem.PerformClick()
+                       main.DemoItem.PerformClick()
                        Assert.EndsWith("20000" & vbLf & "finished" & vbLf, answers.Messages(1))
                    End Using
                End Sub)
@@ -173,7 +173,7 @@ Public Class RunTests
         Ui.Run(Sub()
                    Dim main As frmMain = OpenWithPaths()
                    main.MenuItemFive.PerformClick()
-                   Assert.True(WaitFor(Function() main.InputTextBox.Text = "1318513204"))
+                   Assert.True(WaitFor(Function() main.OutputTextBox.Text = "1318513204"))
                End Sub)
     End Sub
 End Class

@@ -143,7 +143,7 @@ Public Class ToolWindowTests
                        Assert.False(WaitFor(Function() answers.Messages.Count > 4, 1500))
                        Assert.Equal({"146401.2.3", "20230", "13957", "20230"}, answers.Messages)
                    End Using
-                   Assert.Equal("14996", main.InputTextBox.Text)
+                   Assert.Equal("14996", main.OutputTextBox.Text)
                End Sub)
     End Sub
 
