@@ -12,7 +12,7 @@ Public Class frmAbout
     End Sub
 
     Private Sub SupportLinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles SupportLinkLabel.LinkClicked
-        Dim linkProcess As Process = Process.Start(Helpers.ResourceStrings.ReadEncodedString(971))
+        Process.Start(Helpers.ResourceStrings.ReadEncodedString(971))
     End Sub
 
     Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

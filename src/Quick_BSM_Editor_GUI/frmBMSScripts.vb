@@ -26,7 +26,7 @@ Public Class frmBmsScripts
                     item.UseItemStyleForSubItems = False
                     ' The zero-width second column holds the download location that the click
                     ' handler reads back as SubItems(1).
-                    Dim subitem As ListViewItem.ListViewSubItem = item.SubItems.Add(ResourceStrings.ReadEncodedString(1361) & parts(0).Trim)
+                    item.SubItems.Add(ResourceStrings.ReadEncodedString(1361) & parts(0).Trim)
 
                 End If
             End If
@@ -38,7 +38,7 @@ Public Class frmBmsScripts
         Try
             If ScriptList.SelectedItems.Count > 0 Then
                 If Not Directory.Exists(Application.StartupPath & ResourceStrings.ReadEncodedString(1420)) Then
-                    Dim di As DirectoryInfo = Directory.CreateDirectory(Application.StartupPath & ResourceStrings.ReadEncodedString(1420))
+                    Directory.CreateDirectory(Application.StartupPath & ResourceStrings.ReadEncodedString(1420))
                 End If
                 Dim xpath As String = SharedHelpers.DownloadText(ScriptList.SelectedItems(0).SubItems(1).Text)
                 ' The regex strips characters from the label before it becomes the file name; the
@@ -50,7 +50,7 @@ Public Class frmBmsScripts
                 SharedHelpers.ScriptSaved = True
                 Me.Close()
             Else
-                Dim dialog As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(1496), MsgBoxStyle.Exclamation)
+                MsgBox(ResourceStrings.ReadEncodedString(1496), MsgBoxStyle.Exclamation)
             End If
 
         Catch ex As Exception

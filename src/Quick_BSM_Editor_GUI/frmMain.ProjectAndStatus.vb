@@ -39,7 +39,7 @@ Partial Public Class frmMain
 
         myProcess.StartInfo = myProcessInfo
 
-        Dim mySatus As Boolean = myProcess.Start
+        myProcess.Start()
 
         Dim myString As String
         Using myStreamReader As StreamReader = myProcess.StandardOutput
@@ -60,7 +60,7 @@ Partial Public Class frmMain
     Private Sub OnCo1TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Co1TextBox.TextChanged
         ' The key matches the one LoadIniFile reads into Co1TextBox. Keep the pairs of keys and
         ' boxes in step in both places.
-        Dim TBVS = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12540), Co1TextBox.Text)
+        SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12540), Co1TextBox.Text)
     End Sub
 
     Private Sub OnCo2TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Co2TextBox.TextChanged
@@ -80,15 +80,15 @@ Partial Public Class frmMain
     End Function
 
     Private Sub OnCo3TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Co3TextBox.TextChanged
-        Dim TwV = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12570), Co3TextBox.Text)
+        SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12570), Co3TextBox.Text)
     End Sub
 
     Private Sub OnCo4TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Co4TextBox.TextChanged
-        Dim vawf = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12585), Co4TextBox.Text)
+        SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12585), Co4TextBox.Text)
     End Sub
 
     Private Sub OnCo5TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Co5TextBox.TextChanged
-        Dim TAFaf = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12600), Co5TextBox.Text)
+        SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12600), Co5TextBox.Text)
     End Sub
 
     Private Sub ShowHtmlFileSelector(ByVal sender As Object, ByVal e As EventArgs) Handles OpenHtmlFileItem.Click
@@ -110,7 +110,7 @@ Partial Public Class frmMain
             Dim SHTML As New frmSelectHTML(DAC)
             SHTML.ShowDialog()
         Else
-            Dim res = MsgBox(ResourceStrings.ReadEncodedString(15660), MsgBoxStyle.Critical)
+            MsgBox(ResourceStrings.ReadEncodedString(15660), MsgBoxStyle.Critical)
         End If
 
     End Sub
@@ -211,7 +211,7 @@ Partial Public Class frmMain
             Co4TextBox.Text = TBVSInI.ReadString(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(12585))
             Co5TextBox.Text = TBVSInI.ReadString(ResourceStrings.ReadEncodedString(16065), ResourceStrings.ReadEncodedString(12600))
         Catch ex As Exception
-            Dim res = MsgBox(ex.Message, MsgBoxStyle.Critical)
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub

@@ -111,7 +111,7 @@ Partial Public Class frmMain
             If SharedHelpers.IniFile.ReadBoolean(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12615)) And Not _bsmFilePath = Nothing Then AutoSaveTimer.Interval = (SharedHelpers.IniFile.ReadInteger(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12638)) * 1000) : AutoSaveTimer.Start()
 
         Catch ex As Exception
-            Dim result = MsgBox(ex.Message, MsgBoxStyle.Critical)
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
@@ -139,7 +139,7 @@ Partial Public Class frmMain
 
         Else
 
-            Dim mg = MsgBox(ResourceStrings.ReadEncodedString(12767), MsgBoxStyle.Critical)
+            MsgBox(ResourceStrings.ReadEncodedString(12767), MsgBoxStyle.Critical)
 
         End If
 
@@ -209,7 +209,7 @@ Partial Public Class frmMain
 
         Else
 
-            Dim result = MsgBox(ResourceStrings.ReadEncodedString(12899), MsgBoxStyle.Exclamation)
+            MsgBox(ResourceStrings.ReadEncodedString(12899), MsgBoxStyle.Exclamation)
 
         End If
 

@@ -30,7 +30,7 @@ Partial Public Class frmMain
         ' Output lines are raised on a background thread, so the handler passes them to
         ' WriteOutputLine, which moves them to the UI thread.
         AddHandler myProcess.OutputDataReceived, AddressOf OnToolOutputLine
-        Dim ret As Boolean = myProcess.Start()
+        myProcess.Start()
         ' Reading starts only after Start. Each line, and a final Nothing when the stream closes,
         ' arrives through OnToolOutputLine.
         myProcess.BeginOutputReadLine()
@@ -103,7 +103,7 @@ Partial Public Class frmMain
                     ' has at least one file.
                     If HtmlViewCheckBox.Checked = True AndAlso Files.Length > 0 Then
                         Dim newFe = New frmSelectHTML(stringList)
-                        Dim res = newFe.ShowDialog()
+                        newFe.ShowDialog()
                     End If
 
                 End If
@@ -142,7 +142,7 @@ Partial Public Class frmMain
 
                         ' Stores the saved script path in the settings file under the same key
                         ' that the settings dialog handler uses.
-                        Dim writeboolFileChick As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12427), svfd.FileName)
+                        SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12427), svfd.FileName)
 
                         ' Editing is disabled before the worker thread starts, so the script
                         ' cannot change during the run.
@@ -164,7 +164,7 @@ Partial Public Class frmMain
 
         Else
 
-            Dim AnsCriticalStop = MsgBox(ResourceStrings.ReadEncodedString(12899), MsgBoxStyle.Exclamation)
+            MsgBox(ResourceStrings.ReadEncodedString(12899), MsgBoxStyle.Exclamation)
 
         End If
 
@@ -181,26 +181,26 @@ Partial Public Class frmMain
     Private Sub OnArgumentCheckChanged(sender As Object, e As EventArgs) Handles ArgumentCheck.CheckedChanged
         If ArgumentCheck.Checked Then
             ArgumentTextBox.Enabled = True
-            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5106), ArgumentCheck.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5106), ArgumentCheck.Checked)
         Else
             ArgumentTextBox.Enabled = False
-            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5106), ArgumentCheck.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5106), ArgumentCheck.Checked)
         End If
     End Sub
 
     Private Sub OnOptionBChanged(sender As Object, e As EventArgs) Handles OptionBCheckBox.CheckedChanged
         If OptionBCheckBox.Checked Then
-            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5008), OptionBCheckBox.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5008), OptionBCheckBox.Checked)
         Else
-            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5008), OptionBCheckBox.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5008), OptionBCheckBox.Checked)
         End If
     End Sub
 
     Private Sub OnOptionAChanged(sender As Object, e As EventArgs) Handles OptionACheckBox.CheckedChanged
         If OptionACheckBox.Checked Then
-            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5052), OptionACheckBox.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5052), OptionACheckBox.Checked)
         Else
-            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5052), OptionACheckBox.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(5052), OptionACheckBox.Checked)
         End If
     End Sub
 
@@ -218,9 +218,9 @@ Partial Public Class frmMain
 
     Private Sub OnOptionCChanged(sender As Object, e As EventArgs) Handles OptionCCheckBox.CheckedChanged
         If OptionCCheckBox.Checked Then
-            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4931), OptionCCheckBox.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4931), OptionCCheckBox.Checked)
         Else
-            Dim written As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4931), OptionCCheckBox.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4931), OptionCCheckBox.Checked)
         End If
     End Sub
 
@@ -250,7 +250,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub OnShowOptionsClick(sender As Object, e As EventArgs) Handles OptionsItem.Click
-        Dim result As DialogResult = My.Forms.frmOptions.ShowDialog()
+        My.Forms.frmOptions.ShowDialog()
     End Sub
 
     Private Sub OnDebugWindowChanged(sender As Object, e As EventArgs) Handles DebugWindowCheckBox.CheckedChanged
@@ -277,7 +277,7 @@ Partial Public Class frmMain
         Dim FBD = New FolderBrowserDialog
         If FBD.ShowDialog() = Windows.Forms.DialogResult.OK Then
             OutputFolderLabel.Text = FBD.SelectedPath
-            Dim writeboolFileChick As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12498), FBD.SelectedPath)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12498), FBD.SelectedPath)
             OutputFolderLabel.ForeColor = System.Drawing.Color.Green
         End If
     End Sub
@@ -328,7 +328,7 @@ Partial Public Class frmMain
             _bsmFilePath = SharedHelpers.SelectedScriptPath
             BsmPathLabel.ForeColor = System.Drawing.Color.Green
 
-            Dim writeboolFileChick As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12427), SharedHelpers.SelectedScriptPath)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12427), SharedHelpers.SelectedScriptPath)
         End If
 
     End Sub

@@ -10,7 +10,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Private Sub ShowLatestVersion(sender As Object, e As EventArgs) Handles MenuEntry08.Click
-        Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(13957) & SharedHelpers.FetchLatestVersion(), MsgBoxStyle.Information)
+        MsgBox(ResourceStrings.ReadEncodedString(13957) & SharedHelpers.FetchLatestVersion(), MsgBoxStyle.Information)
     End Sub
 
     Private Sub RunToolWithoutArguments(sender As Object, e As EventArgs) Handles DemoItem.Click
@@ -23,30 +23,30 @@ Partial Public Class frmMain
         p.StartInfo.FileName = Application.StartupPath & ResourceStrings.ReadEncodedString(12673)
         p.StartInfo.Arguments = ""
         p.StartInfo.CreateNoWindow = True
-        Dim k = p.Start()
+        p.Start()
         ' Both pipes are read while the tool runs, so it never waits on a full one: the error
         ' stream is read and left unshown, the output is read to its end before the wait.
         p.BeginErrorReadLine()
         Dim y = p.StandardOutput.ReadToEnd()
         p.WaitForExit()
         p.Dispose()
-        Dim strResult As MsgBoxResult = MsgBox(y)
+        MsgBox(y)
 
     End Sub
 
     Private Sub ShowMd5Window(sender As Object, e As EventArgs) Handles MenuEntry01.Click
         If File.Exists(InputFileLabel.Text) Then
             SharedHelpers.InputFilePath = InputFileLabel.Text
-            Dim res As DialogResult = frmScriptRunning.ShowDialog()
+            frmScriptRunning.ShowDialog()
         Else
-            Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(14026), MsgBoxStyle.Exclamation)
+            MsgBox(ResourceStrings.ReadEncodedString(14026), MsgBoxStyle.Exclamation)
         End If
     End Sub
 
     Private Sub ShowSizeWindow(sender As Object, e As EventArgs) Handles MenuEntry04.Click
         If File.Exists(InputFileLabel.Text) Then
             SharedHelpers.InputFilePath = InputFileLabel.Text
-            Dim res As DialogResult = frmLocationPusher.ShowDialog()
+            frmLocationPusher.ShowDialog()
         Else
             MsgBox(ResourceStrings.ReadEncodedString(14026), MsgBoxStyle.Exclamation)
         End If
@@ -54,34 +54,34 @@ Partial Public Class frmMain
 
     Private Sub OnOptionFChanged(sender As Object, e As EventArgs) Handles BackupCheckBox.CheckedChanged
         If BackupCheckBox.Checked = True Then
-            Dim blnResultSaved = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4755), BackupCheckBox.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4755), BackupCheckBox.Checked)
         Else
-            Dim blnResultSaved = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4755), BackupCheckBox.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4755), BackupCheckBox.Checked)
         End If
 
     End Sub
 
     Private Sub OnOptionEChanged(sender As Object, e As EventArgs) Handles OptionCheckOne.CheckedChanged
         If OptionCheckOne.Checked = True Then
-            Dim blnResultSaved = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4669), OptionCheckOne.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4669), OptionCheckOne.Checked)
         Else
-            Dim blnResultSaved = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4669), OptionCheckOne.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4669), OptionCheckOne.Checked)
         End If
     End Sub
 
     Private Sub OnOptionHChanged(sender As Object, e As EventArgs) Handles NinthOptionCheck.CheckedChanged
         If NinthOptionCheck.Checked = True Then
-            Dim blnResultSaved = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4587), NinthOptionCheck.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4587), NinthOptionCheck.Checked)
         Else
-            Dim blnResultSaved = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4587), NinthOptionCheck.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4587), NinthOptionCheck.Checked)
         End If
     End Sub
 
     Private Sub OnOptionGChanged(sender As Object, e As EventArgs) Handles EighthOptionCheck.CheckedChanged
         If EighthOptionCheck.Checked = True Then
-            Dim blnResultSaved = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4493), EighthOptionCheck.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4493), EighthOptionCheck.Checked)
         Else
-            Dim blnResultSaved = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4493), EighthOptionCheck.Checked)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(4493), EighthOptionCheck.Checked)
         End If
     End Sub
 
@@ -104,7 +104,7 @@ Partial Public Class frmMain
         Try
             BsmPathLabel.Text = vbNullString
 
-            Dim X As Boolean = SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12427), BsmPathLabel.Text)
+            SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(12427), BsmPathLabel.Text)
             CodeEditor.Clear()
         Catch ex As Exception
 
@@ -114,9 +114,9 @@ Partial Public Class frmMain
     Private Sub ShowCutterWindow(sender As Object, e As EventArgs) Handles MenuEntry07.Click
         If File.Exists(InputFileLabel.Text) Then
             SharedHelpers.InputFilePath = InputFileLabel.Text
-            Dim res As DialogResult = frmScriptEditor.ShowDialog()
+            frmScriptEditor.ShowDialog()
         Else
-            Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(14026), MsgBoxStyle.Exclamation)
+            MsgBox(ResourceStrings.ReadEncodedString(14026), MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -152,7 +152,7 @@ Partial Public Class frmMain
 
     Private Sub ShowInstalledVersion(sender As Object, e As EventArgs) Handles MenuEntry03.Click
         Dim ver As String = SharedHelpers.IniFile.ReadString(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(14625))
-        Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(14640) & ver, MsgBoxStyle.Information)
+        MsgBox(ResourceStrings.ReadEncodedString(14640) & ver, MsgBoxStyle.Information)
     End Sub
 
     Private Sub CheckForUpdates()
@@ -209,9 +209,9 @@ Partial Public Class frmMain
             Invoke(Sub() OutputTextBox.AppendText(ResourceStrings.ReadEncodedString(15519)))
             SharedHelpers.IniFile.Write(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(14625), SharedHelpers.FetchLatestVersion())
             Invoke(Sub() OutputTextBox.AppendText(ResourceStrings.ReadEncodedString(15583)))
-            Dim strResult As MsgBoxResult = MsgBox(ResourceStrings.ReadEncodedString(15622), MsgBoxStyle.Information)
+            MsgBox(ResourceStrings.ReadEncodedString(15622), MsgBoxStyle.Information)
         Catch ex As Exception
-            Dim Y As DialogResult = MessageBox.Show(ex.Message)
+            MessageBox.Show(ex.Message)
         Finally
 
         End Try

@@ -89,8 +89,8 @@ Public Class frmMainHEX
 
         ' The order of these two Add calls must match the Select Case in
         ' encodingToolStripComboBox_SelectedIndexChanged.
-        Dim i As Integer = Me.encodingToolStripComboBox.Items.Add(encoding.ToString)
-        i = Me.encodingToolStripComboBox.Items.Add(ebcdic.ToString)
+        Me.encodingToolStripComboBox.Items.Add(encoding.ToString)
+        Me.encodingToolStripComboBox.Items.Add(ebcdic.ToString)
         Me.encodingToolStripComboBox.SelectedIndex = 0
         ' Setting SelectedIndex raises SelectedIndexChanged, which applies the setting. Index 0
         ' gives 8 bytes per line and index 2 of the groups list gives a group size of 4.
@@ -127,7 +127,7 @@ Public Class frmMainHEX
     ''' </summary>
     Private Sub FindToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles findToolStripMenuItem.Click
         ' Called only to show or focus the find form; the result is not used.
-        Dim findForm As FormFind = getFindForm()
+        getFindForm()
     End Sub
 
     ''' <summary>

@@ -10,7 +10,7 @@ Public Class frmSelectHTML
 
     Private Sub frmSelectHTML_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         For Each ii As String In paths
-            Dim lvi As ListViewItem = _lvFiles.Items.Add(ii)
+            _lvFiles.Items.Add(ii)
         Next
     End Sub
 

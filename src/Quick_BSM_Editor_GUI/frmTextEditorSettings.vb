@@ -45,7 +45,7 @@ Public Class frmTextEditorSettings
     End Sub
 
     Private Sub AddMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddMenuItem.Click
-        Dim item As ListViewItem = KeyWords.Items.Add("")
+        KeyWords.Items.Add("")
     End Sub
 
     Private Sub EditMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditMenuItem.Click
