@@ -49,7 +49,7 @@ Partial Public Class frmMain
         End Using
         myProcess.Dispose()
 
-        OutputTextBox.Text = myString.ToString
+        OutputTextBox.Text = myString
 
     End Sub
 

@@ -157,7 +157,7 @@ Partial Public Class frmMain
 
     Private Sub CheckForUpdates()
         Dim CheckVer As String = SharedHelpers.IniFile.ReadString(ResourceStrings.ReadEncodedString(4029), ResourceStrings.ReadEncodedString(14625))
-        Dim LatestVer As String = CStr(SharedHelpers.FetchLatestVersion())
+        Dim LatestVer As String = SharedHelpers.FetchLatestVersion()
         ' With no latest version known (the download failed and said so), nothing is offered.
         If LatestVer = Nothing Then Return
         If Not CheckVer.Trim = LatestVer.Trim Then
